@@ -1,0 +1,63 @@
+Public Class frmMenu
+    Private iMenu As Integer
+    Private iItem As Integer
+    ' 加载
+    Private Sub fMenu_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ' Sized from the last menu index so every list label gets a matching index prefix.
+        Dim cIdx As New cIdx(mTaiKou.aMenu.Length - 1)    ' 索引前缀类
+        Dim i As Integer
+        lvwText.Columns.Clear()
+        lvwText.Columns.Add("序号", 62)
+        lvwText.Columns.Add("文本", 152)
+        lstMenu.Items.Clear()
+        For i = 0 To mTaiKou.aMenu.Length - 1
+            lstMenu.Items.Add(cIdx.sIndex(i))
+        Next
+    End Sub
+    ' 切换
+    Private Sub lstMenu_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstMenu.SelectedIndexChanged
+        iMenu = lstMenu.SelectedIndex
+        Dim cMenu As cMenu = mTaiKou.aMenu(iMenu)
+        Dim i As Integer
+        Dim lvwi As ListViewItem
+        Dim cIdx As cIdx
+        txtColumn.Text = cMenu.Column
+        txtRow.Text = cMenu.Row
+        cIdx = New cIdx(cMenu.sItem.Length - 1)
+        lvwText.Items.Clear()
+        For i = 0 To cMenu.sItem.Length - 1
+            lvwi = New ListViewItem()
+            lvwi.Text = cIdx.sIndex(i)
+            lvwi.SubItems.Add(cMenu.sItem(i))
+            lvwText.Items.Add(lvwi)
+        Next
+        ' 选中上次选中的项
+        If iItem > cMenu.sItem.Length - 1 Then
+            iItem = cMenu.sItem.Length - 1
+        End If
+        ' Selecting the row raises lvwText_SelectedIndexChanged, which fills the text box and
+        ' enables saving.
+        lvwText.Items(iItem).Selected = True
+    End Sub
+    ' 选择
+    Private Sub lvwText_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lvwText.SelectedIndexChanged
+        If lvwText.SelectedIndices.Count > 0 Then
+            iItem = lvwText.SelectedIndices(0)
+            txtsItem.Text = mTaiKou.aMenu(iMenu).sItem(iItem)
+            btnSave.Enabled = True
+        End If
+    End Sub
+    ' 保存
+    Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
+        ' Order matters: change the entry, re-encode this menu into the lump at the same index,
+        ' then rewrite every lump to menu_dat.
+        mTaiKou.aMenu(iMenu).sItem(iItem) = txtsItem.Text
+        mTaiKou.aLump(iMenu).Buffer = mTaiKou.aMenu(iMenu).Write
+        cLump.Write(mTaiKou.menu_dat, mTaiKou.aLump)
+        ' 刷新
+        Dim cMenu As cMenu = mTaiKou.aMenu(iMenu)
+        txtColumn.Text = cMenu.Column
+        txtRow.Text = cMenu.Row
+        lvwText.Items(iItem).SubItems(1).Text = txtsItem.Text
+    End Sub
+End Class

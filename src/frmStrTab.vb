@@ -1,0 +1,88 @@
+Public Class frmStrTab
+
+	Private iStrTab As Integer = 1
+	Private iText As Integer
+
+	Private Sub frmFBS_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+		lvwStrTab.Columns.Clear()
+		lvwStrTab.Columns.Add("序号", 62)
+		lvwStrTab.Columns.Add("文本", 352)
+
+		lstStrTab.Items.Clear()
+		Dim i As Integer
+		For i = 0 To aStrTab.Count - 1
+			lstStrTab.Items.Add(i)
+		Next
+		' Setting SelectedIndex raises lstText_SelectedIndexChanged, which fills the entry list.
+		lstStrTab.SelectedIndex = iStrTab - 1
+	End Sub
+
+	Private Sub lstText_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles lstStrTab.SelectedIndexChanged
+		' Tables are taken from aStrTab starting at 1, so list position 0 maps to aStrTab.Item(1).
+		iStrTab = lstStrTab.SelectedIndex + 1
+
+		Dim str_tab As cStrTab = aStrTab.Item(iStrTab)
+		Dim idx As New cIdx(str_tab.Count - 1)
+
+		lvwStrTab.Items.Clear()
+
+		Dim lvwItem As ListViewItem
+		Dim i As Integer
+		For i = 0 To str_tab.Count - 1
+			lvwItem = New ListViewItem
+			lvwItem.Text = idx.sIndex(i)
+			lvwItem.SubItems.Add(str_tab.Item(i))
+			lvwStrTab.Items.Add(lvwItem)
+		Next
+
+		' iText is kept from the previously shown table, so limit it to this table's last entry.
+		If iText > (str_tab.Count() - 1) Then
+			iText = str_tab.Count() - 1
+		End If
+
+		' Selecting raises lvwStrTab_SelectedIndexChanged, which fills the text, hex, offset and
+		' length boxes.
+		lvwStrTab.Items(iText).Selected = True
+
+	End Sub
+
+
+	Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
+		Dim s_tab As cStrTab = aStrTab.Item(iStrTab)
+		s_tab.Item(iText) = txtText.Text
+
+		Call SaveFile()
+
+		lvwStrTab.Items(iText).SubItems(1).Text = s_tab.Item(iText)
+		txtText.Text = s_tab.Item(iText)
+		txtBuffer.Text = Byte2Hex(s_tab.Buffer(iText))
+
+	End Sub
+
+	Private Sub SaveFile()
+		Dim m_writer As IO.BinaryWriter
+		Dim m_stream As New IO.FileStream(main_exe, IO.FileMode.Open)
+		m_writer = New IO.BinaryWriter(m_stream)
+		aStrTab(iStrTab).Write(m_writer)
+		m_writer.Close()
+	End Sub
+
+	Private Sub lvwStrTab_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles lvwStrTab.SelectedIndexChanged
+		If lvwStrTab.SelectedIndices.Count > 0 Then
+			iText = lvwStrTab.SelectedIndices.Item(0)
+
+			Dim s_tab As cStrTab = aStrTab.Item(iStrTab)
+
+			txtText.Text = s_tab.Item(iText)
+			txtBuffer.Text = Byte2Hex(s_tab.Buffer(iText))
+
+			txtFrom.Text = "&H" & Hex$(s_tab.From(iText))
+			txtLength.Text = CStr(s_tab.Length(iText))
+
+			' Save stays disabled until an entry is selected.
+			btnSave.Enabled = True
+
+		End If
+
+	End Sub
+End Class
