@@ -54,7 +54,7 @@ Public Class cStrTab
         v_bw.Write(Data)
     End Sub
 
-    Default Public Property Text(ByVal v_Index As Integer) As String
+    Default Public Property Item(ByVal v_Index As Integer) As String
         Get
             If v_Index >= 0 And v_Index < Count Then
                 Return sItem(v_Index)

@@ -8,7 +8,7 @@ Public Class cTxtTab
         aItem = v_Items
     End Sub
 
-    Default Public Property Text(ByVal v_Index As Integer) As String
+    Default Public Property Item(ByVal v_Index As Integer) As String
         Get
             If v_Index >= 0 And v_Index < aItem.Length Then
                 Return aItem(v_Index)

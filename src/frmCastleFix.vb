@@ -70,6 +70,21 @@ Partial Public Class frmCastleFix
         mTaiKou.SelCastle(mTaiKou.aCastleFix(iCastleFix).aLink(i), lvwLink.Items(i).SubItems(1).Text)
     End Sub
 
+    Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Dim cf As cCastleFix = mTaiKou.aCastleFix(iCastleFix)
+
+        cf.Map = numMap.Value
+        cf.X = numX.Value
+        cf.Y = numY.Value
+        cf(cCastleFix.eAttrib.Citizen) = numCitizen.Value
+        cf(cCastleFix.eAttrib.Rev) = numRev.Value
+        cf(cCastleFix.eAttrib.Limit) = numLimit.Value
+        ' The inverse of the display 10 + value * 3.
+        cf(cCastleFix.eAttrib.Product) = (numProduct.Value - 10) \ 3
+
+        SaveFile()
+    End Sub
+
     Private Sub SaveFile()
         Dim bw As IO.BinaryWriter
 

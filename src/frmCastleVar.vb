@@ -86,12 +86,12 @@ Public Class frmCastleVar
             numRifle.Value = .Rifle * RifleScale
             numHorse.Value = .Horse * HorseScale
 
-            chkCapital.Checked = .State(cCastleVar.eState.Capital) <> 0
-            chkCombat.Checked = .State(cCastleVar.eState.Combat) <> 0
-            chkDirect.Checked = .State(cCastleVar.eState.Direct) <> 0
-            chkLink.Checked = .State(cCastleVar.eState.Link) <> 0
-            chkType.Checked = .State(cCastleVar.eState.Type) <> 0
-            numLv.Value = .State(cCastleVar.eState.Lv)
+            chkCapital.Checked = .vState(cCastleVar.eState.Capital) <> 0
+            chkCombat.Checked = .vState(cCastleVar.eState.Combat) <> 0
+            chkDirect.Checked = .vState(cCastleVar.eState.Direct) <> 0
+            chkLink.Checked = .vState(cCastleVar.eState.Link) <> 0
+            chkType.Checked = .vState(cCastleVar.eState.Type) <> 0
+            numLv.Value = .vState(cCastleVar.eState.Lv)
 
             numDefense.Value = .Defense
         End With
@@ -111,6 +111,43 @@ Public Class frmCastleVar
 
 
         btnSave.Enabled = True
+    End Sub
+
+    Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        With Me.aCastleVar(iCastle)
+            .sName = txtName.Text
+            .Crop = numCrop.Value
+            .Control = numControl.Value
+            .Money = numMoney.Value / MoneyScale
+            .Food = numFood.Value / FoodScale
+            .Soldier = numSoldier.Value
+            .Morale = numMorale.Value
+            .Rifle = numRifle.Value / RifleScale
+            .Horse = numHorse.Value / HorseScale
+
+            .vState(cCastleVar.eState.Capital) = chkCapital.Checked
+            .vState(cCastleVar.eState.Combat) = chkCombat.Checked
+            .vState(cCastleVar.eState.Direct) = chkDirect.Checked
+            .vState(cCastleVar.eState.Link) = chkLink.Checked
+            .vState(cCastleVar.eState.Type) = chkType.Checked
+            .vState(cCastleVar.eState.Lv) = numLv.Value
+
+            .Defense = numDefense.Value
+        End With
+
+        With Me.aCastleSpy(iCastle)
+            .Crop = numSpyCrop.Value
+            .Control = numSpyControl.Value
+            .Money = numSpyMoney.Value / MoneyScale
+            .Food = numSpyFood.Value / FoodScale
+            .Soldier = numSpySoldier.Value
+            .Morale = numSpyMorale.Value
+            .Rifle = numSpyRifle.Value / RifleScale
+            .Horse = numSpyHorse.Value / HorseScale
+        End With
+
+        SaveFile()
+        lstCastleVar.Items(iCastle) = New cIdx(Me.aCastleVar.Length - 1).sPrefix(CUInt(iCastle)) & Me.aCastleVar(iCastle).sName
     End Sub
 
     Private Sub btnSelect_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSelect.Click

@@ -66,17 +66,41 @@ Public Class frmGirl
                 txtAdvice.Hide()
                 chkIdle.Hide()
                 chkEvade.Hide()
-                chkNoble.Checked = .Attrib(cGirl.eAttrib.Noble)
-                chkMadam.Checked = .Attrib(cGirl.eAttrib.Madam)
-                chkRev.Checked = .Attrib(cGirl.eAttrib.Rev)
-                chkCommit.Checked = .Attrib(cGirl.eAttrib.Commit)
-                chkBeauty.Checked = .Attrib(cGirl.eAttrib.Beauty)
-                chkGentle.Checked = .Attrib(cGirl.eAttrib.Gentle)
-                chkVanity.Checked = .Attrib(cGirl.eAttrib.Vanity)
-                chkSimple.Checked = .Attrib(cGirl.eAttrib.Simple)
+                chkNoble.Checked = .vAttrib(cGirl.eAttrib.Noble)
+                chkMadam.Checked = .vAttrib(cGirl.eAttrib.Madam)
+                chkRev.Checked = .vAttrib(cGirl.eAttrib.Rev)
+                chkCommit.Checked = .vAttrib(cGirl.eAttrib.Commit)
+                chkBeauty.Checked = .vAttrib(cGirl.eAttrib.Beauty)
+                chkGentle.Checked = .vAttrib(cGirl.eAttrib.Gentle)
+                chkVanity.Checked = .vAttrib(cGirl.eAttrib.Vanity)
+                chkSimple.Checked = .vAttrib(cGirl.eAttrib.Simple)
             End If
             picHime.Image = GetHime(numPic.Value)
         End With
+    End Sub
+
+    Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        With aGirl(iGirl)
+            .sName = txtName.Text
+            .Pic = numPic.Value
+            .Amity = numAmity.Value
+            ' Entry 29 keeps title and advice in the same byte; they are set by their pickers.
+            If iGirl = 29 Then
+                .vWife(cGirl.eWife.Idle) = chkIdle.Checked
+                .vWife(cGirl.eWife.Evade) = chkEvade.Checked
+            Else
+                .vAttrib(cGirl.eAttrib.Noble) = chkNoble.Checked
+                .vAttrib(cGirl.eAttrib.Madam) = chkMadam.Checked
+                .vAttrib(cGirl.eAttrib.Rev) = chkRev.Checked
+                .vAttrib(cGirl.eAttrib.Commit) = chkCommit.Checked
+                .vAttrib(cGirl.eAttrib.Beauty) = chkBeauty.Checked
+                .vAttrib(cGirl.eAttrib.Gentle) = chkGentle.Checked
+                .vAttrib(cGirl.eAttrib.Vanity) = chkVanity.Checked
+                .vAttrib(cGirl.eAttrib.Simple) = chkSimple.Checked
+            End If
+        End With
+        SaveFile()
+        LoadList()
     End Sub
 
     Private Sub LoadList()

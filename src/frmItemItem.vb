@@ -24,6 +24,22 @@ Public Class frmItemItem
         picItem.Image = mGraph.GetGraph(mGraph.eGraph.Item, numPic.Value)
     End Sub
 
+    Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
+        pItem.sName = txtName.Text
+        pItem.Price = numPrice.Value
+        pItem(cItem.eAttrib.Value) = numValue.Value
+        pItem(cItem.eAttrib.Assay) = chkAssay.Checked
+        pItem.Pic = numPic.Value
+        Save = True
+        Me.Close()
+    End Sub
+
+    Private Sub txtType_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtType.Click
+        ShowCombo("类别", mTaiKou.aItemType, pItem(cItem.eAttrib.Type), txtType.Text)
+        ' A type above 5 also sets the picture.
+        numPic.Value = pItem.Pic
+    End Sub
+
     Private Sub txtOwner_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtOwner.Click
         mTaiKou.SelOwner(pItem.Owner, txtOwner.Text)
     End Sub

@@ -283,6 +283,104 @@ Public Class frmMain
 
     End Sub
 
+    ''' <summary>
+    ''' Every field goes back into the record, the inverse of cboUser_SelectedIndexChanged. The
+    ''' pickers have already stored their values.
+    ''' </summary>
+    Private Sub mnuSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+
+        Dim iIdx As Integer
+
+        With mTaiKou.aUser(mTaiKou.iUser)
+
+            .vConfig(cUser.eConfig.Ninja) = chkNinja.Checked
+            .vConfig(cUser.eConfig.Info) = chkInfo.Checked
+            .vConfig(cUser.eConfig.Sound) = chkSound.Checked
+            .vConfig(cUser.eConfig.Music) = chkMusic.Checked
+            .vConfig(cUser.eConfig.Animate) = chkAnimate.Checked
+
+            .Speed = numSpeed.Value
+
+            .Year = numYear.Value - Century
+            .Month = numMonth.Value
+            .Day = numDay.Value
+            .Hour = numHour.Value
+
+            .MapX = numMapX.Value
+            .MapY = numMapY.Value
+
+            .vTaskType(cUser.eTaskType.Cate) = mConvert.Bin2Ulng(txtCate.Text)
+            .vTaskType(cUser.eTaskType.Abort) = chkAbort.Checked
+
+            .TaskTerm = numTaskTerm.Value
+            mConvert.Hex2Byte(txtRev08.Text, .Rev08)
+
+            .vTaskDataW(cUser.eTaskDataW.Value) = numTaskDataW.Value
+            .vTaskDataW(cUser.eTaskDataW.Fail) = chkFail.Checked
+
+            .vTaskState(cUser.eTaskState.Delay) = chkDelay.Checked
+            .vTaskState(cUser.eTaskState.Leave) = chkLeave.Checked
+            .vTaskState(cUser.eTaskState.Over) = chkOver.Checked
+            .vTaskState(cUser.eTaskState.Active) = chkActive.Checked
+            .vTaskState(cUser.eTaskState.Grace) = chkGrace.Checked
+            .vTaskState(cUser.eTaskState.Attend) = chkAttend.Checked
+
+            .TaskData1 = numTaskData1.Value
+
+            .EventStage = numEventStage.Value
+            mConvert.Hex2Byte(txtRev09.Text, .Rev09)
+
+            For iIdx = 0 To lvwEventState.Items.Count - 1
+                .vEventState(iIdx) = lvwEventState.Items(iIdx).Checked
+            Next
+
+            For iIdx = 0 To lvwEventOrg.Items.Count - 1
+                .vEventOrg(iIdx) = lvwEventOrg.Items(iIdx).Checked
+            Next
+
+            .EventRename = If(chkEventRename.Checked, 1, 0)
+            .EventRecruit = numEventRecruit.Value
+            mConvert.Hex2Byte(txtRev10.Text, .Rev10)
+            mConvert.Hex2Byte(txtRev05.Text, .Rev05)
+
+            .AddSamurai = numAddSamurai.Value
+            .AddItem = numAddItem.Value
+            mConvert.Hex2Byte(txtRev11.Text, .Rev11)
+            .Money = numMoney.Value / MoneyScale
+
+            .vAbateCmd(cUser.eAbateCmd.All) = chkAll.Checked
+            .vAbateCmd(cUser.eAbateCmd.WaiJiao) = chkWaiJiao.Checked
+            .vAbateCmd(cUser.eAbateCmd.MouLue) = chkMouLue.Checked
+            .vAbateCmd(cUser.eAbateCmd.GongZhu) = chkGongZhu.Checked
+            .vAbateCmd(cUser.eAbateCmd.NeiZheng) = chkNeiZheng.Checked
+            .vAbateCmd(cUser.eAbateCmd.HuiJian) = chkHuiJian.Checked
+            .vAbateCmd(cUser.eAbateCmd.JieJian) = chkJieJian.Checked
+            .vAbateCmd(cUser.eAbateCmd.HuiJia) = chkHuiJia.Checked
+            .vAbateCmd(cUser.eAbateCmd.HuiYi) = chkHuiYi.Checked
+            .vAbateCmd(cUser.eAbateCmd.Rev) = mConvert.Bin2Ulng(txtCmdRev.Text)
+
+            .Attend = numAttend.Value
+
+            mConvert.Hex2Byte(txtRev06.Text, .Rev06)
+            mConvert.Hex2Byte(txtRev12.Text, .Rev12)
+            mConvert.Hex2Byte(txtRev02.Text, .Rev02)
+            mConvert.Hex2Byte(txtRev03.Text, .Rev03)
+            mConvert.Hex2Byte(txtRev04.Text, .Rev04)
+
+            .Map = numMap.Value
+            .X = numX.Value
+            .Y = numY.Value
+
+            ' The record goes back where it was read: main.exe for 新游戏, save.dat for the saves.
+            Dim bw As New System.IO.BinaryWriter(New System.IO.FileStream(.File, System.IO.FileMode.Open))
+            bw.BaseStream.Seek(.Offset, System.IO.SeekOrigin.Begin)
+            .Write(bw)
+            bw.Close()
+
+        End With
+
+    End Sub
+
     Private Sub mnuUserTown_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuUserTown.Click
 
         Dim frmTownVar As New frmTownVar

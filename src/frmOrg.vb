@@ -239,6 +239,28 @@ Public Class frmOrg
         End If
     End Sub
 
+    Private Sub txtRank_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        ShowCombo("官衔", mTaiKou.aRank, aOrg(iOrg)(cOrg.eTitle.Rank), txtRank.Text)
+        lstOrg_SelectedIndexChanged(sender, e)
+    End Sub
+
+    Private Sub txtTitle_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        Dim o As cOrg = aOrg(iOrg)
+        Select Case o(cOrg.eTitle.Rank)
+            Case 0
+                Exit Sub
+            Case 1, 3
+                ShowCombo("官职", mTaiKou.aOrgTitle2, o(cOrg.eTitle.Name), txtTitle.Text)
+            Case Else
+                ' The name is counted from this rank's first entry in aOrgTitle1.
+                Dim iShift As Integer = mTaiKou.aTitleShift(o(cOrg.eTitle.Rank) - 1)
+                Dim iName As Integer = iShift + o(cOrg.eTitle.Name)
+                ShowCombo("官职", mTaiKou.aOrgTitle1, iName, txtTitle.Text)
+                o(cOrg.eTitle.Name) = iName - iShift
+        End Select
+        lstOrg_SelectedIndexChanged(sender, e)
+    End Sub
+
     Private Sub txtAction_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtAction.Click
         ShowCombo("动向", aAction, aOrg(iOrg).Action, txtAction.Text)
     End Sub

@@ -103,17 +103,17 @@ Public Class frmSamuraiItem
             Me.numSword.Value = .Sword
             Me.numAmbition.Value = .Ambition
 
-            Me.numRifleLv.Value = .Skill(.eSkill.Rifle)
-            Me.numHorseLv.Value = .Skill(.eSkill.Horse)
-            Me.numBuild.Value = .Skill(.eSkill.Build)
-            Me.numArgue.Value = .Skill(.eSkill.Argue)
-            Me.numTrick.Value = .Skill(.eSkill.Trick)
-            Me.numTea.Value = .Skill(.eSkill.Tea)
-            Me.numArt.Value = .Skill(.eSkill.Art)
+            Me.numRifleLv.Value = .vSkill(.eSkill.Rifle)
+            Me.numHorseLv.Value = .vSkill(.eSkill.Horse)
+            Me.numBuild.Value = .vSkill(.eSkill.Build)
+            Me.numArgue.Value = .vSkill(.eSkill.Argue)
+            Me.numTrick.Value = .vSkill(.eSkill.Trick)
+            Me.numTea.Value = .vSkill(.eSkill.Tea)
+            Me.numArt.Value = .vSkill(.eSkill.Art)
 
             ' Award and Fill are stored as skill entries; any non-zero value counts as set.
-            Me.chkAward.Checked = (.Skill(.eSkill.Award) <> 0)
-            Me.chkFill.Checked = (.Skill(.eSkill.Fill) <> 0)
+            Me.chkAward.Checked = (.vSkill(.eSkill.Award) <> 0)
+            Me.chkFill.Checked = (.vSkill(.eSkill.Fill) <> 0)
 
             Me.numHP.Value = .HP
             Me.numSalary.Value = .Salary
@@ -154,6 +154,87 @@ Public Class frmSamuraiItem
 
         Me.Token = True
         LoadOthers()
+    End Sub
+
+    Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        ' Org, home, title, face, actions, task type, target and army post are stored by their
+        ' pickers; everything else is taken from the controls here.
+        With Me.pSamurai
+            .sFirst = Me.txtFirst.Text
+            .sLast = Me.txtLast.Text
+
+            .CurMap = Me.numCurMap.Value
+            .CurX = Me.numCurX.Value
+            .CurY = Me.numCurY.Value
+            .SrcMap = Me.numSrcMap.Value
+            .SrcX = Me.numSrcX.Value
+            .SrcY = Me.numSrcY.Value
+            .DestMap = Me.numDestMap.Value
+            .DestX = Me.numDestX.Value
+            .DestY = Me.numDestY.Value
+
+            Hex2Byte(Me.txtRev01.Text, .Rev01)
+            Hex2Byte(Me.txtRev03.Text, .Rev03)
+
+            .Trust = Me.numTrust.Value
+            .StrategyXp = Me.numStrategyXp.Value
+            .StrategyLv = Me.numStrategyLv.Value
+            .TacticXp = Me.numTacticXp.Value
+            .TacticLv = Me.numTactictLv.Value
+
+            .Foreign = Me.numForeign.Value
+            .Biz = Me.numBiz.Value
+            .Charm = Me.numCharm.Value
+            .Conduct = Me.numConduct.Value
+            .Sword = Me.numSword.Value
+            .Ambition = Me.numAmbition.Value
+
+            .vSkill(.eSkill.Rifle) = Me.numRifleLv.Value
+            .vSkill(.eSkill.Horse) = Me.numHorseLv.Value
+            .vSkill(.eSkill.Build) = Me.numBuild.Value
+            .vSkill(.eSkill.Argue) = Me.numArgue.Value
+            .vSkill(.eSkill.Trick) = Me.numTrick.Value
+            .vSkill(.eSkill.Tea) = Me.numTea.Value
+            .vSkill(.eSkill.Art) = Me.numArt.Value
+            .vSkill(.eSkill.Award) = Me.chkAward.Checked
+            .vSkill(.eSkill.Fill) = Me.chkFill.Checked
+
+            .HP = Me.numHP.Value
+            .Salary = Me.numSalary.Value
+
+            .vTask(.eTask.Done) = Me.chkDone.Checked
+            .vTask(.eTask.Abort) = Me.chkAbort.Checked
+            .vTask(.eTask.Over) = Me.chkOver.Checked
+            .vTarget(.eTarget.Wait) = Me.chkWait.Checked
+
+            .Soldier = Me.numSoldier.Value
+            .vHorse = Me.numHorseQty.Value
+            .vRifle = Me.numRifleQty.Value
+            .Morale = Me.numMorale.Value
+
+            .vPerson(.ePerson.Betray) = Me.chkBetray.Checked
+            .vPerson(.ePerson.Rev1) = Me.chkPersonRev1.Checked
+            .vPerson(.ePerson.Know) = Me.chkKnow.Checked
+            .vPerson(.ePerson.Rev3) = Me.chkPersonRev3.Checked
+            .vPerson(.ePerson.Hate) = Me.chkHate.Checked
+            .vPerson(.ePerson.Rev5) = Me.chkPersonRev5.Checked
+            .vPerson(.ePerson.Rev6) = Me.chkPersonRev6.Checked
+            .vPerson(.ePerson.Dead) = Me.chkDead.Checked
+
+            .vArmy(.eArmy.Protege) = Me.chkArmyProtege.Checked
+            .vArmy(.eArmy.Aged) = Me.chkArmyAged.Checked
+            .vArmy(.eArmy.Combat) = Me.chkCombat.Checked
+            .vArmy(.eArmy.Team) = Me.chkTeam.Checked
+
+            .vStyle(.eStyle.Type) = Me.numType.Value
+            .vStyle(.eStyle.Firm) = Me.chkFirm.Checked
+            .vStyle(.eStyle.Honest) = Me.chkHonest.Checked
+            .vStyle(.eStyle.Mind) = Me.chkMind.Checked
+            .vStyle(.eStyle.Brave) = Me.chkBrave.Checked
+        End With
+
+        Me.Save = True
+        Me.Close()
     End Sub
 
     Private Sub txtOrg_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtOrg.Click
