@@ -46,7 +46,7 @@ Public Class cLump
       v_Lump(i).Offset = CUInt(v_Lump(i - 1).Offset + v_Lump(i - 1).Buffer.Length)
     Next i
 
-    fs = New System.IO.FileStream(v_File, IO.FileMode.Open)
+    fs = New System.IO.FileStream(v_File, IO.FileMode.Create)
     bw = New System.IO.BinaryWriter(fs)
 
     'Write lump(s)

@@ -341,6 +341,7 @@ Public Class frmGraph
 
         idxGraph = New cIdx(aGraph.Count - 1)
 
+        lstMain.BeginUpdate()
         lstMain.Items.Clear()
         If aOffset.Count > 0 Then
             ' The last offset recorded is passed to cIdx, and the same idxOffset formats every
@@ -354,6 +355,7 @@ Public Class frmGraph
                 lstMain.Items.Add(idxGraph.sIndex(i))
             Next
         End If
+        lstMain.EndUpdate()
         ' If no images were read, for example from an empty file, the list has no rows and setting
         ' index 0 throws ArgumentOutOfRangeException.
         lstMain.SelectedIndex = 0

@@ -91,6 +91,15 @@ Module Game
     End Sub
 
     ''' <summary>
+    ''' Selects only the row whose first cell's Tag holds the record index v_Index.
+    ''' </summary>
+    Public Sub Choose(ByVal v_List As ListView, ByVal v_Index As Integer)
+        For Each row As ListViewItem In v_List.Items
+            row.Selected = (CInt(row.SubItems(0).Tag) = v_Index)
+        Next
+    End Sub
+
+    ''' <summary>
     ''' Rethrows the first failure met inside a dialog.
     ''' </summary>
     Public Sub Done()
