@@ -147,7 +147,8 @@ Public Class frmCastleVar
         End With
 
         SaveFile()
-        lstCastleVar.Items(iCastle) = New cIdx(Me.aCastleVar.Length - 1).sPrefix(CUInt(iCastle)) & Me.aCastleVar(iCastle).sName
+        LoadList()
+        lstCastleVar.SelectedIndex = iCastle
     End Sub
 
     Private Sub btnSelect_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSelect.Click
