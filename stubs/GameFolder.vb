@@ -10,7 +10,7 @@ Imports System.Text
 Public Module GameFolder
     Const Countries As Integer = 39, Towns As Integer = 17, Castles As Integer = 123, Samurai As Integer = 241
     Const Factions As Integer = 20, Faces As Integer = 256, Princesses As Integer = 30
-    Public Const TbsCount As Integer = 50, TitemCount As Integer = 20
+    Const TbsCount As Integer = 50, TitemCount As Integer = 20
     Const Family As String = "東西南北山川田中村井木森林石岡島本松竹梅"
     Const Given As String = "甲乙丙丁戊己庚辛壬癸子丑寅卯辰巳午未申酉戌亥"
 
