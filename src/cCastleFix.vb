@@ -50,7 +50,7 @@ Public Class cCastleFix
 					Return 3 - mBit.GetBit(bAttrib, v_Start, 2)
 				Case eAttrib.Product
 					' Product is stored halved: stored 3 reads as 6, and setting 7 saves 3.
-					Return mBit.GetBit(bAttrib, v_Start, 4) << 1
+					Return mBit.GetBit(bAttrib, v_Start, 2) << 1
 				Case Else
 					Return mBit.GetBit(bAttrib, v_Start, 2)
 			End Select
@@ -61,7 +61,7 @@ Public Class cCastleFix
 					mBit.SetBit(bAttrib, v_Start, 2, 3 - value)
 				Case eAttrib.Product
 					value >>= 1
-					mBit.SetBit(bAttrib, v_Start, 4, value)
+					mBit.SetBit(bAttrib, v_Start, 2, value)
 				Case Else
 					mBit.SetBit(bAttrib, v_Start, 2, value)
 			End Select

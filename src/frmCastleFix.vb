@@ -18,6 +18,7 @@ Partial Public Class frmCastleFix
         numCitizen.Maximum = MaxLv
         numRev.Maximum = MaxLv
         numLimit.Maximum = MaxLv
+        numProduct.Minimum = cCastleFix.CropBase
 
         lvwLink.Columns.Clear()
         lvwLink.Columns.Add("序号", 40)
@@ -60,8 +61,8 @@ Partial Public Class frmCastleFix
         numY.Value = cf.Y
         numCitizen.Value = cf(cCastleFix.eAttrib.Citizen)
         numRev.Value = cf(cCastleFix.eAttrib.Rev)
-        ' Stored production is shown as 10 + value * 3, so a stored 2 displays as 16.
-        numProduct.Value = 10 + cf(cCastleFix.eAttrib.Product) * 3
+        ' Stored production is shown as CropBase + value * 3, so a stored 2 displays as 16.
+        numProduct.Value = cCastleFix.CropBase + cf(cCastleFix.eAttrib.Product) * 3
         numLimit.Value = cf(cCastleFix.eAttrib.Limit)
     End Sub
 
@@ -79,8 +80,8 @@ Partial Public Class frmCastleFix
         cf(cCastleFix.eAttrib.Citizen) = numCitizen.Value
         cf(cCastleFix.eAttrib.Rev) = numRev.Value
         cf(cCastleFix.eAttrib.Limit) = numLimit.Value
-        ' The inverse of the display 10 + value * 3.
-        cf(cCastleFix.eAttrib.Product) = (numProduct.Value - 10) \ 3
+        ' The inverse of the display CropBase + value * 3.
+        cf(cCastleFix.eAttrib.Product) = (numProduct.Value - cCastleFix.CropBase) \ 3
 
         SaveFile()
     End Sub

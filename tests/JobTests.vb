@@ -376,6 +376,7 @@ Public Class JobTests
                                            d.numY.Value = 10
                                            d.numCitizen.Value = 1
                                            d.numProduct.Value = 22
+                                           d.numLimit.Value = 2
                                            d.lvwLink.Items(0).Selected = True
                                            Game.OnDialog(Of frmCastleVar)(Sub(c)
                                                                               c.lstCastleVar.SelectedIndex = 50
@@ -391,6 +392,13 @@ Public Class JobTests
         Assert.Equal(New Integer() {300, 9, 10}, New Integer() {cf.Map, cf.X, cf.Y})
         Assert.Equal(1, CInt(cf(cCastleFix.eAttrib.Citizen)))
         Assert.Equal(4, CInt(cf(cCastleFix.eAttrib.Product)))
+        Assert.Equal(2, CInt(cf(cCastleFix.eAttrib.Limit)))
+        Game.OnDialog(Of frmCastleFix)(Sub(d)
+                                           d.lstCastleFix.SelectedIndex = 3
+                                           Assert.Equal(New Decimal() {22, 2}, New Decimal() {d.numProduct.Value, d.numLimit.Value})
+                                           Assert.Throws(Of ArgumentOutOfRangeException)(Sub() d.numProduct.Value = 5)
+                                       End Sub)
+        f.mnuSysCastle.PerformClick()
     End Sub
 
     <Fact>
