@@ -35,6 +35,8 @@ Public Class frmToff
     End Sub
 
     Private Sub lstToff_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstToff.SelectedIndexChanged
+        ' LoadList's Items.Clear leaves no selection; iToff is kept for btnSave_Click to select again.
+        If lstToff.SelectedIndex < 0 Then Exit Sub
         iToff = lstToff.SelectedIndex
 
         With aToff(iToff)

@@ -26,6 +26,11 @@ Public Class cChgPnt
     Dim aTemp() As Byte
 
     v_br.BaseStream.Seek(Offset, System.IO.SeekOrigin.Begin)
+    ' A file too short to hold the signature and the value is not valid.
+    If Offset + 4 + Len > v_br.BaseStream.Length Then
+      bValid = False
+      Return
+    End If
     aTemp = v_br.ReadBytes(4)
     ' All four bytes must match for the point to count as valid.
     If aTemp(0) = Verify(0) And aTemp(1) = Verify(1) And aTemp(2) = Verify(2) And aTemp(3) = Verify(3) Then

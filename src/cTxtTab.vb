@@ -10,7 +10,7 @@ Public Class cTxtTab
 
     Default Public Property Item(ByVal v_Index As Integer) As String
         Get
-            If v_Index >= 0 And v_Index < aItem.Length Then
+            If Not IsNothing(aItem) AndAlso v_Index >= 0 AndAlso v_Index < aItem.Length Then
                 Return aItem(v_Index)
             Else
                 ' An out-of-range index returns the number itself as text.
@@ -35,6 +35,7 @@ Public Class cTxtTab
 
     Public ReadOnly Property Count() As Integer
         Get
+            If IsNothing(aItem) Then Return 0
             Return aItem.Length
         End Get
     End Property

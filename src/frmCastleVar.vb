@@ -63,6 +63,8 @@ Public Class frmCastleVar
     End Sub
 
     Private Sub lstCastleVar_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstCastleVar.SelectedIndexChanged
+        ' LoadList's Items.Clear leaves no selection; iCastle is kept for btnSave_Click to select again.
+        If lstCastleVar.SelectedIndex < 0 Then Exit Sub
         iCastle = lstCastleVar.SelectedIndex
         Dim CastleVar As cCastleVar = Me.aCastleVar(iCastle)
         ' aCastleSpy is indexed in parallel with aCastleVar, so it needs at least as many entries.

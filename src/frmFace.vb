@@ -16,9 +16,10 @@ Public Class frmFace
         numMouth.Maximum = 7
         numNose.Maximum = 3
         Token = True
-        ' Setting numIndex to its current value raises no ValueChanged, so the picture is loaded
-        ' here.
+        ' Setting numIndex to its current value raises no ValueChanged, so the name and the picture
+        ' are loaded here.
         If Index = numIndex.Value Then
+            txtIndex.Text = pIdx.sData(Index)
             picFace.Image = mGraph.GetFace(Index)
         Else
             numIndex.Value = Index

@@ -28,6 +28,8 @@ Public Class frmGirl
     End Sub
 
     Private Sub lstGirl_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstGirl.SelectedIndexChanged
+        ' LoadList's Items.Clear leaves no selection; iGirl is kept for LoadList to select again.
+        If lstGirl.SelectedIndex < 0 Then Exit Sub
         iGirl = lstGirl.SelectedIndex
         With aGirl(iGirl)
             txtName.Text = .sName

@@ -88,6 +88,8 @@ Public Class frmOrg
                 ByVal e As System.EventArgs) _
                 Handles lstOrg.SelectedIndexChanged
         ' ** 显示势力信息 **
+        ' LoadList's Items.Clear leaves no selection; iOrg is kept for btnSave_Click to select again.
+        If lstOrg.SelectedIndex < 0 Then Exit Sub
         ' 设置当前索引
         iOrg = lstOrg.SelectedIndex
 

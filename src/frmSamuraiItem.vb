@@ -305,8 +305,9 @@ Public Class frmSamuraiItem
     End Sub
 
     Private Sub chkOver_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkOver.CheckedChanged
-        ' Only checking the box sends the general home; clearing it changes nothing else.
-        If Me.chkOver.Checked Then
+        ' Only the user checking the box sends the general home: Token is off while Load fills it,
+        ' and clearing it changes nothing else.
+        If Me.Token And Me.chkOver.Checked Then
             Me.GoHome()
         End If
     End Sub

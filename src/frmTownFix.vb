@@ -79,7 +79,7 @@ Public Class frmTownFix
         ' Only the edited row is refreshed, because the other rows already match the arrays.
         lvwTown.Items(iTown).SubItems(1).Text = numMap.Value
         lvwTown.Items(iTown).SubItems(2).Text = numPrice.Value
-        lvwTown.Items(iTown).SubItems(3).Text = numProduct.Value
+        lvwTown.Items(iTown).SubItems(3).Text = aHorseYield(iTown) * ProductScale
 
     End Sub
 End Class

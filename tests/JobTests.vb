@@ -206,6 +206,10 @@ Public Class JobTests
                 Game.Choose(d.lvwSamurai, 3)
                 Game.OnDialog(Of frmSamuraiItem)(
                     Sub(it)
+                        ' A set Over flag is only shown: opening does not send the warrior home.
+                        Assert.True(it.chkOver.Checked)
+                        Assert.Equal(9D, it.numDestX.Value)
+                        Assert.Equal(3, CInt(it.pSamurai.CurAction))
                         it.txtFirst.Text = "竹"
                         Game.OnDialog(Of frmFace)(Sub(fc)
                                                       fc.numIndex.Value = 100
@@ -237,6 +241,11 @@ Public Class JobTests
                 d.btnEdit.PerformClick()
                 Assert.Equal("竹" & user.aSamurai(3).sLast, d.lvwSamurai.SelectedItems(0).SubItems(1).Text)
             End Sub)
+        With user.aSamurai(3)
+            .vTask(cSamurai.eTask.Over) = 1
+            .DestX = 9
+            .CurAction = 3
+        End With
         f.mnuUserSamurai.PerformClick()
         Dim b() As Byte = Game.Bytes("save.dat")
         Dim s3 As New cSamurai(New BinaryReader(New MemoryStream(b, CInt(user.fSamurai + 3 * 71), 71)))
@@ -504,6 +513,11 @@ Public Class JobTests
                                      Assert.False(d.btnSave.Visible)
                                  End Sub)
         f.mnuPgm.PerformClick()
+
+        ' A file that ends inside a signature is not valid.
+        Dim cut As String = Path.Combine(Game.Dir, "cut.exe")
+        File.WriteAllBytes(cut, b.Take(&H15106 + 2).ToArray())
+        Assert.False(cChgPnt.FileValid(cut, {New cChgPnt(&H15106, &H81, &H3E, &H66, &H0, 2)}))
     End Sub
 
     <Fact>
@@ -518,6 +532,16 @@ Public Class JobTests
                                           Dim code() As Byte = mText.Encode("東")
                                           d.numChar.Value = code(0) * 256 + code(1)
                                           Assert.NotNull(d.picChar.Image)
+
+                                          ' Lead bytes &H83 and &H94 have glyphs of their own: the one of &H8381 is blanked.
+                                          Dim pat() As Byte = Game.Bytes("1.pat")
+                                          Dim idx As Integer = 2 * 188 + &H81 - 128 + 653 - 1
+                                          Array.Clear(pat, 28 * idx + (idx \ 18) * 8, 28)
+                                          File.WriteAllBytes(mTaiKou.pat_1, pat)
+                                          d.numChar.Value = &H8381
+                                          Dim blank As Color = CType(d.picChar.Image, Bitmap).GetPixel(0, 1)
+                                          d.numChar.Value = &H9481
+                                          Assert.NotEqual(blank, CType(d.picChar.Image, Bitmap).GetPixel(0, 1))
                                       End Sub)
         f.mnuTool.PerformClick()
     End Sub
