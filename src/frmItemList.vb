@@ -89,6 +89,7 @@ Public Class frmItemList
                 ' item.
                 LoadList(v_Pos)
             End If
+            f.Dispose()
         End If
     End Sub
 End Class

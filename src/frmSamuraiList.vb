@@ -352,6 +352,7 @@ Public Class frmSamuraiList
                 ' The list is rebuilt with the current view and the edited record reselected.
                 LoadList(iIdx)
             End If
+            pDlg.Dispose()
         End If
     End Sub
 

@@ -606,7 +606,7 @@ Module mGraph
                 If gb < &H91 Then
                     idx = gb - &H81
                 Else
-                    idx = gb - &H82
+                    idx = gb - &H81
                 End If
                 ' Each lead byte has 188 slots, numbered from 1: 10 digits, 26 upper, 26 lower and
                 ' 126 from 128-253.

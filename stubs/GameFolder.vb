@@ -121,7 +121,7 @@ Public Module GameFolder
         put.Write(Planes(56 * 24, 7))
         Keep(v_Dir, "graph.put", put)
         File.WriteAllBytes(Path.Combine(v_Dir, "graph.dat"), Packed(15))
-        File.WriteAllBytes(Path.Combine(v_Dir, "1.pat"), Glyphs(514))
+        File.WriteAllBytes(Path.Combine(v_Dir, "1.pat"), Glyphs(516))
         File.WriteAllBytes(Path.Combine(v_Dir, "2.pat"), Glyphs(429))
 
         ' One picture each for the other files the picture viewer lists.

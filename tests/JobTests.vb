@@ -533,15 +533,22 @@ Public Class JobTests
                                           d.numChar.Value = code(0) * 256 + code(1)
                                           Assert.NotNull(d.picChar.Image)
 
-                                          ' Lead bytes &H83 and &H94 have glyphs of their own: the one of &H8381 is blanked.
+                                          ' Lead bytes &H83 and &H94, and &H90 and &H91, have glyphs of their own: the ones of
+                                          ' &H8381 and &H9081 are blanked.
                                           Dim pat() As Byte = Game.Bytes("1.pat")
-                                          Dim idx As Integer = 2 * 188 + &H81 - 128 + 653 - 1
-                                          Array.Clear(pat, 28 * idx + (idx \ 18) * 8, 28)
+                                          For Each lead As Integer In {&H83, &H90}
+                                              Dim idx As Integer = (lead - &H81) * 188 + &H81 - 128 + 653 - 1
+                                              Array.Clear(pat, 28 * idx + (idx \ 18) * 8, 28)
+                                          Next
                                           File.WriteAllBytes(mTaiKou.pat_1, pat)
                                           d.numChar.Value = &H8381
                                           Dim blank As Color = CType(d.picChar.Image, Bitmap).GetPixel(0, 1)
-                                          d.numChar.Value = &H9481
-                                          Assert.NotEqual(blank, CType(d.picChar.Image, Bitmap).GetPixel(0, 1))
+                                          d.numChar.Value = &H9081
+                                          Assert.Equal(blank, CType(d.picChar.Image, Bitmap).GetPixel(0, 1))
+                                          For Each other As Integer In {&H9481, &H9181}
+                                              d.numChar.Value = other
+                                              Assert.NotEqual(blank, CType(d.picChar.Image, Bitmap).GetPixel(0, 1))
+                                          Next
                                       End Sub)
         f.mnuTool.PerformClick()
     End Sub
