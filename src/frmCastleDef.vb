@@ -1,7 +1,7 @@
 Imports System.IO
 Public Class frmCastleDef
 
-    Private Sub frmDefence_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmCastleDef_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Raise Maximum before setting Value, or stored levels above the default 100 throw
         ' ArgumentOutOfRangeException.
         numLv0.Maximum = 255

@@ -8,7 +8,7 @@ Public Class frmCombo
     ''' </summary>
     Private Token As Boolean = True
 
-    Private Sub frmString_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmCombo_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Must be set before Index is assigned, as the default Maximum of 100 rejects larger
         ' values.
         numCode.Maximum = 255         '初始化代码空间数

@@ -7,7 +7,7 @@ Public Class frmGate
     Dim iPortal As Byte
     Dim Token As Boolean
 
-    Private Sub frmTown_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmGate_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' These maximums match the stored widths, UInt16 for maps and Byte for coordinates, so the
         ' conversions in btnSave_Click cannot overflow.

@@ -1,7 +1,7 @@
 Public Class frmItemItem
     Public pItem As cItem
     Public Save As Boolean
-    Private Sub frmItem_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmItemItem_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Limits go first: NumericUpDown defaults to a maximum of 100 and rejects a larger Value,
         ' so a stored price of 200 would fail.
         numPrice.Maximum = [Byte].MaxValue

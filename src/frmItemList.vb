@@ -4,7 +4,7 @@ Public Class frmItemList
     Public Offset As Long
     Public aItem() As cItem
     Private pLviSorter As cLviSorter
-    Private Sub frmList_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmItemList_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         pLviSorter = New cLviSorter
         lvwItem.ListViewItemSorter = pLviSorter
         lvwItem.Items.Clear()

@@ -29,7 +29,7 @@ Partial Class frmMain
         Me.mnuUserItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuUserToff = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuUserGirl = New System.Windows.Forms.ToolStripMenuItem()
-        Me.numUserOrg = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuUserOrg = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuUserSamurai = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuUserCastle = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuSys = New System.Windows.Forms.ToolStripMenuItem()
@@ -196,7 +196,7 @@ Partial Class frmMain
         '
         'mnuUser
         '
-        Me.mnuUser.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuUserTown, Me.mnuUserItem, Me.mnuUserToff, Me.mnuUserGirl, Me.numUserOrg, Me.mnuUserSamurai, Me.mnuUserCastle})
+        Me.mnuUser.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuUserTown, Me.mnuUserItem, Me.mnuUserToff, Me.mnuUserGirl, Me.mnuUserOrg, Me.mnuUserSamurai, Me.mnuUserCastle})
         Me.mnuUser.Name = "mnuUser"
         Me.mnuUser.Size = New System.Drawing.Size(43, 21)
         Me.mnuUser.Text = "进度"
@@ -225,11 +225,11 @@ Partial Class frmMain
         Me.mnuUserGirl.Size = New System.Drawing.Size(98, 22)
         Me.mnuUserGirl.Text = "姬"
         '
-        'numUserOrg
+        'mnuUserOrg
         '
-        Me.numUserOrg.Name = "numUserOrg"
-        Me.numUserOrg.Size = New System.Drawing.Size(98, 22)
-        Me.numUserOrg.Text = "势力"
+        Me.mnuUserOrg.Name = "mnuUserOrg"
+        Me.mnuUserOrg.Size = New System.Drawing.Size(98, 22)
+        Me.mnuUserOrg.Text = "势力"
         '
         'mnuUserSamurai
         '
@@ -1428,7 +1428,7 @@ Partial Class frmMain
     Friend WithEvents mnuSys As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuSysItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuSysSamurai As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents numUserOrg As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuUserOrg As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuMenu As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuMsg As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents Label3 As System.Windows.Forms.Label

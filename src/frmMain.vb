@@ -440,7 +440,7 @@ Public Class frmMain
 
     End Sub
 
-    Private Sub numUserOrg_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles numUserOrg.Click
+    Private Sub mnuUserOrg_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuUserOrg.Click
 
         Dim frmOrg As New frmOrg
 

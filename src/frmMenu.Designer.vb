@@ -27,7 +27,7 @@ Partial Class frmMenu
         Me.Label8 = New System.Windows.Forms.Label()
         Me.lvwText = New System.Windows.Forms.ListView()
         Me.btnSave = New System.Windows.Forms.Button()
-        Me.txtsItem = New System.Windows.Forms.TextBox()
+        Me.txtItem = New System.Windows.Forms.TextBox()
         Me.txtColumn = New System.Windows.Forms.TextBox()
         Me.txtRow = New System.Windows.Forms.TextBox()
         Me.Label1 = New System.Windows.Forms.Label()
@@ -81,12 +81,12 @@ Partial Class frmMenu
         Me.btnSave.Text = "保存"
         Me.btnSave.UseVisualStyleBackColor = True
         '
-        'txtsItem
+        'txtItem
         '
-        Me.txtsItem.Location = New System.Drawing.Point(255, 229)
-        Me.txtsItem.Name = "txtsItem"
-        Me.txtsItem.Size = New System.Drawing.Size(80, 20)
-        Me.txtsItem.TabIndex = 62
+        Me.txtItem.Location = New System.Drawing.Point(255, 229)
+        Me.txtItem.Name = "txtItem"
+        Me.txtItem.Size = New System.Drawing.Size(80, 20)
+        Me.txtItem.TabIndex = 62
         '
         'txtColumn
         '
@@ -121,7 +121,7 @@ Partial Class frmMenu
         Me.Controls.Add(Me.Label1)
         Me.Controls.Add(Me.txtRow)
         Me.Controls.Add(Me.txtColumn)
-        Me.Controls.Add(Me.txtsItem)
+        Me.Controls.Add(Me.txtItem)
         Me.Controls.Add(Me.btnSave)
         Me.Controls.Add(Me.lvwText)
         Me.Controls.Add(Me.Label10)
@@ -142,7 +142,7 @@ Partial Class frmMenu
     Friend WithEvents Label8 As System.Windows.Forms.Label
     Friend WithEvents lvwText As System.Windows.Forms.ListView
     Friend WithEvents btnSave As System.Windows.Forms.Button
-    Friend WithEvents txtsItem As System.Windows.Forms.TextBox
+    Friend WithEvents txtItem As System.Windows.Forms.TextBox
     Friend WithEvents txtColumn As System.Windows.Forms.TextBox
     Friend WithEvents txtRow As System.Windows.Forms.TextBox
     Friend WithEvents Label1 As System.Windows.Forms.Label

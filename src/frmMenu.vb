@@ -2,7 +2,7 @@ Public Class frmMenu
     Private iMenu As Integer
     Private iItem As Integer
     ' 加载
-    Private Sub fMenu_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmMenu_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Sized from the last menu index so every list label gets a matching index prefix.
         Dim cIdx As New cIdx(mTaiKou.aMenu.Length - 1)    ' 索引前缀类
         Dim i As Integer
@@ -43,7 +43,7 @@ Public Class frmMenu
     Private Sub lvwText_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lvwText.SelectedIndexChanged
         If lvwText.SelectedIndices.Count > 0 Then
             iItem = lvwText.SelectedIndices(0)
-            txtsItem.Text = mTaiKou.aMenu(iMenu).sItem(iItem)
+            txtItem.Text = mTaiKou.aMenu(iMenu).sItem(iItem)
             btnSave.Enabled = True
         End If
     End Sub
@@ -51,13 +51,13 @@ Public Class frmMenu
     Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
         ' Order matters: change the entry, re-encode this menu into the lump at the same index,
         ' then rewrite every lump to menu_dat.
-        mTaiKou.aMenu(iMenu).sItem(iItem) = txtsItem.Text
+        mTaiKou.aMenu(iMenu).sItem(iItem) = txtItem.Text
         mTaiKou.aLump(iMenu).Buffer = mTaiKou.aMenu(iMenu).Write
         cLump.Write(mTaiKou.menu_dat, mTaiKou.aLump)
         ' 刷新
         Dim cMenu As cMenu = mTaiKou.aMenu(iMenu)
         txtColumn.Text = cMenu.Column
         txtRow.Text = cMenu.Row
-        lvwText.Items(iItem).SubItems(1).Text = txtsItem.Text
+        lvwText.Items(iItem).SubItems(1).Text = txtItem.Text
     End Sub
 End Class

@@ -5,7 +5,7 @@ Public Class frmMsg
     Private iMsg As Integer
     Private aCategory As cTxtTab
     ' 加载
-    Private Sub fMenu_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmMsg_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         lvwMsg.Columns.Clear()
         lvwMsg.Columns.Add("序号", 62)
         lvwMsg.Columns.Add("文本", 552)

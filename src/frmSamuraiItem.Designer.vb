@@ -33,7 +33,7 @@ Partial Class frmSamuraiItem
         Me.Label6 = New System.Windows.Forms.Label()
         Me.Label7 = New System.Windows.Forms.Label()
         Me.numTacticXp = New System.Windows.Forms.NumericUpDown()
-        Me.numTactictLv = New System.Windows.Forms.NumericUpDown()
+        Me.numTacticLv = New System.Windows.Forms.NumericUpDown()
         Me.Label8 = New System.Windows.Forms.Label()
         Me.Label9 = New System.Windows.Forms.Label()
         Me.numTrust = New System.Windows.Forms.NumericUpDown()
@@ -142,7 +142,7 @@ Partial Class frmSamuraiItem
         CType(Me.numStrategyXp, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.numStrategyLv, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.numTacticXp, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.numTactictLv, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.numTacticLv, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.numTrust, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.numSalary, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.numHP, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -266,13 +266,13 @@ Partial Class frmSamuraiItem
         Me.numTacticXp.TabIndex = 44
         Me.numTacticXp.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
-        'numTactictLv
+        'numTacticLv
         '
-        Me.numTactictLv.Location = New System.Drawing.Point(169, 298)
-        Me.numTactictLv.Name = "numTactictLv"
-        Me.numTactictLv.Size = New System.Drawing.Size(80, 20)
-        Me.numTactictLv.TabIndex = 43
-        Me.numTactictLv.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.numTacticLv.Location = New System.Drawing.Point(169, 298)
+        Me.numTacticLv.Name = "numTacticLv"
+        Me.numTacticLv.Size = New System.Drawing.Size(80, 20)
+        Me.numTacticLv.TabIndex = 43
+        Me.numTacticLv.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
         'Label8
         '
@@ -1311,7 +1311,7 @@ Partial Class frmSamuraiItem
         Me.Controls.Add(Me.Label6)
         Me.Controls.Add(Me.Label7)
         Me.Controls.Add(Me.numTacticXp)
-        Me.Controls.Add(Me.numTactictLv)
+        Me.Controls.Add(Me.numTacticLv)
         Me.Controls.Add(Me.txtLast)
         Me.Controls.Add(Me.Label5)
         Me.Controls.Add(Me.Label4)
@@ -1329,7 +1329,7 @@ Partial Class frmSamuraiItem
         CType(Me.numStrategyXp, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.numStrategyLv, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.numTacticXp, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.numTactictLv, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.numTacticLv, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.numTrust, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.numSalary, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.numHP, System.ComponentModel.ISupportInitialize).EndInit()
@@ -1376,7 +1376,7 @@ Partial Class frmSamuraiItem
     Friend WithEvents Label6 As System.Windows.Forms.Label
     Friend WithEvents Label7 As System.Windows.Forms.Label
     Friend WithEvents numTacticXp As System.Windows.Forms.NumericUpDown
-    Friend WithEvents numTactictLv As System.Windows.Forms.NumericUpDown
+    Friend WithEvents numTacticLv As System.Windows.Forms.NumericUpDown
     Friend WithEvents Label8 As System.Windows.Forms.Label
     Friend WithEvents Label9 As System.Windows.Forms.Label
     Friend WithEvents numTrust As System.Windows.Forms.NumericUpDown

@@ -9,7 +9,7 @@ Public Class frmSamuraiItem
         AddHandler btnSave.Click, AddressOf btnSave_Click
     End Sub
 
-    Private Sub fSamurai_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub frmSamuraiItem_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         ' Ranges must be set before any Value is assigned. A NumericUpDown rejects values above
         ' its Maximum, and the default Maximum of 100 is lower than many stored values.
         Me.numCurMap.Maximum = UShort.MaxValue
@@ -25,7 +25,7 @@ Public Class frmSamuraiItem
         Me.numStrategyXp.Maximum = UShort.MaxValue
         Me.numStrategyLv.Maximum = Byte.MaxValue
         Me.numTacticXp.Maximum = UShort.MaxValue
-        Me.numTactictLv.Maximum = Byte.MaxValue
+        Me.numTacticLv.Maximum = Byte.MaxValue
         Me.numForeign.Maximum = Byte.MaxValue
         Me.numBiz.Maximum = Byte.MaxValue
         Me.numCharm.Maximum = Byte.MaxValue
@@ -94,7 +94,7 @@ Public Class frmSamuraiItem
             Me.numStrategyXp.Value = .StrategyXp
             Me.numStrategyLv.Value = .StrategyLv
             Me.numTacticXp.Value = .TacticXp
-            Me.numTactictLv.Value = .TacticLv
+            Me.numTacticLv.Value = .TacticLv
 
             Me.numForeign.Value = .Foreign
             Me.numBiz.Value = .Biz
@@ -180,7 +180,7 @@ Public Class frmSamuraiItem
             .StrategyXp = Me.numStrategyXp.Value
             .StrategyLv = Me.numStrategyLv.Value
             .TacticXp = Me.numTacticXp.Value
-            .TacticLv = Me.numTactictLv.Value
+            .TacticLv = Me.numTacticLv.Value
 
             .Foreign = Me.numForeign.Value
             .Biz = Me.numBiz.Value
@@ -243,7 +243,7 @@ Public Class frmSamuraiItem
         End With
     End Sub
 
-    Private Sub txtCastle_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtHome.Click
+    Private Sub txtHome_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtHome.Click
         With Me.pSamurai
             SelCastle(.Home, Me.txtHome.Text)
             ' When the new home has an entry in aCastleFix, the source position becomes that

@@ -24,7 +24,7 @@ Public Class frmSamuraiList
 
     Private pLviSorter As cLviSorter
 
-    Private Sub frmList_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmSamuraiList_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         pLviSorter = New cLviSorter
         lvwSamurai.ListViewItemSorter = pLviSorter

@@ -3,7 +3,7 @@ Public Class frmStrTab
 	Private iStrTab As Integer = 1
 	Private iText As Integer
 
-	Private Sub frmFBS_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+	Private Sub frmStrTab_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 		lvwStrTab.Columns.Clear()
 		lvwStrTab.Columns.Add("序号", 62)
 		lvwStrTab.Columns.Add("文本", 352)
@@ -13,11 +13,11 @@ Public Class frmStrTab
 		For i = 0 To aStrTab.Count - 1
 			lstStrTab.Items.Add(i)
 		Next
-		' Setting SelectedIndex raises lstText_SelectedIndexChanged, which fills the entry list.
+		' Setting SelectedIndex raises lstStrTab_SelectedIndexChanged, which fills the entry list.
 		lstStrTab.SelectedIndex = iStrTab - 1
 	End Sub
 
-	Private Sub lstText_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles lstStrTab.SelectedIndexChanged
+	Private Sub lstStrTab_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles lstStrTab.SelectedIndexChanged
 		' Tables are taken from aStrTab starting at 1, so list position 0 maps to aStrTab.Item(1).
 		iStrTab = lstStrTab.SelectedIndex + 1
 

@@ -179,7 +179,7 @@ Public Class JobTests
                 d.numTrust.Value = 77
                 d.btnSave.PerformClick()
             End Sub)
-        f.numUserOrg.PerformClick()
+        f.mnuUserOrg.PerformClick()
         Dim b() As Byte = Game.Bytes("save.dat")
         Dim pos As Long = mTaiKou.aUser(1).fOrg + 2 * 33
         Assert.Equal(555, Game.UShortAt(b, pos + 22))
@@ -314,7 +314,7 @@ Public Class JobTests
         Game.OnDialog(Of frmMenu)(Sub(d)
                                       d.lstMenu.SelectedIndex = 5
                                       d.lvwText.Items(1).Selected = True
-                                      d.txtsItem.Text = "城"
+                                      d.txtItem.Text = "城"
                                       d.btnSave.PerformClick()
                                   End Sub)
         f.mnuMenu.PerformClick()
