@@ -222,37 +222,37 @@ Public Class frmGraph
                 Do While fs.Position < fs.Length
                     aOffset.Add("&H" + Hex(fs.Position))
                     Select Case fs.Position
-                        Case Is >= 45994
+                        Case Is >= eGraph.Skill
                             width = 56
                             height = 24
-                        Case Is >= 44914
+                        Case Is >= eGraph.Tea
                             width = 40
                             height = 24
-                        Case Is >= 44340
+                        Case Is >= eGraph.Ninja2
                             width = 56
                             height = 82
-                        Case Is >= 40896
+                        Case Is >= eGraph.Ninja8
                             width = 56
                             height = 82
-                        Case Is >= 24480
+                        Case Is >= eGraph.Item
                             width = 48
                             height = 48
-                        Case Is >= 12960
+                        Case Is >= eGraph.Castle
                             width = 80
                             height = 64
-                        Case Is >= 6912
+                        Case Is >= eGraph.Weather
                             width = 72
                             height = 32
-                        Case Is >= 1536
+                        Case Is >= eGraph.Button
                             width = 32
                             height = 32
                         Case Else
                             width = 64
                             height = 64
                     End Select
-                    ' Only the image that starts exactly at 44340 is read with ReadBmp28. Later
-                    ' images below 44914 keep 56 by 82 but go through ReadBmp883.
-                    If fs.Position = 44340 Then
+                    ' Only the image that starts exactly at Ninja2 is read with ReadBmp28. Later
+                    ' images below Tea keep 56 by 82 but go through ReadBmp883.
+                    If fs.Position = eGraph.Ninja2 Then
                         aGraph.Add(ReadBmp28(br, width, height, pal))
                     Else
                         aGraph.Add(ReadBmp883(br, width, height, pal))

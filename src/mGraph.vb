@@ -17,24 +17,24 @@ Module mGraph
     End Enum
 
     Public Function NewPalette(ByVal v_PixFmt As PixelFormat) As ColorPalette
-        Dim www As Bitmap
-        www = New Bitmap(1, 1, v_PixFmt)
+        Dim bmp As Bitmap
+        bmp = New Bitmap(1, 1, v_PixFmt)
         ' ColorPalette has no public constructor, so a palette is taken from a throwaway 1×1
         ' bitmap.
-        NewPalette = www.Palette
+        NewPalette = bmp.Palette
     End Function
 
     Public Function ReadPalette8(ByVal v_br As BinaryReader) As ColorPalette
         Dim r, g, b As Byte
         ReadPalette8 = NewPalette(PixelFormat.Format4bppIndexed)
-        For www As Integer = 0 To 7
+        For i As Integer = 0 To 7
             ' A Byte shift drops bits past bit 7, so only the low nibble counts: 15 becomes 240.
             r = v_br.ReadByte << 4
             g = v_br.ReadByte << 4
             b = v_br.ReadByte << 4
             ' The second byte read goes to blue and the third to green. Only entries 0-7 are set;
             ' entries 8-15 keep the 4bpp defaults.
-            ReadPalette8.Entries(www) = Color.FromArgb(r, b, g)
+            ReadPalette8.Entries(i) = Color.FromArgb(r, b, g)
         Next
     End Function
 
@@ -62,7 +62,7 @@ Module mGraph
 
         Dim btData As Byte
         Dim index As Integer = 0
-        Dim jish As Color
+        Dim clr As Color
 
         ' width*height must be a multiple of 8. Each byte holds 8 pixels, most significant bit
         ' first; a set bit takes palette entry 7 and a clear bit takes entry 0.
@@ -77,13 +77,13 @@ Module mGraph
                     c = 0
                 End If
 
-                jish = v_Palette.Entries(c)
+                clr = v_Palette.Entries(c)
                 ' 32bpp GDI+ pixels sit in memory as blue, green, red, alpha. The entry's R
                 ' therefore goes to the blue channel and its B to red. The fourth byte stays 0,
                 ' which Format32bppRgb ignores.
-                aBuf(index) = jish.R
-                aBuf(index + 1) = jish.G
-                aBuf(index + 2) = jish.B
+                aBuf(index) = clr.R
+                aBuf(index + 1) = clr.G
+                aBuf(index + 2) = clr.B
                 index += 4
                 bits = bits >> 1
             Next n
@@ -98,7 +98,7 @@ Module mGraph
         Dim aBuf(v_Width * v_height * 4 - 1) As Byte
 
         Dim index As Integer = 0
-        Dim jish As Color
+        Dim clr As Color
         Dim bRGB As Byte
         For x As Double = 0 To (v_Width * v_height) / 8 - 1
             ' Three bytes per 8 pixels, one per index bit (byte 0 is bit 0), so a 64×80 image
@@ -123,10 +123,10 @@ Module mGraph
                 Else
                     bRGB = bRGB And &HFB
                 End If
-                jish = v_Palette.Entries(bRGB)
-                aBuf(index) = jish.R
-                aBuf(index + 1) = jish.G
-                aBuf(index + 2) = jish.B
+                clr = v_Palette.Entries(bRGB)
+                aBuf(index) = clr.R
+                aBuf(index + 1) = clr.G
+                aBuf(index + 2) = clr.B
                 index += 4
                 bits = bits >> 1
             Next n
@@ -141,7 +141,7 @@ Module mGraph
         Dim aBuf(v_Width * v_height * 4 - 1) As Byte
 
         Dim index As Integer = 0
-        Dim jish As Color
+        Dim clr As Color
         Dim bRGB As Byte
         For x As Double = 0 To (v_Width * v_height) / 8 - 1
             Buf = v_br.ReadBytes(Buf.Length)
@@ -170,10 +170,10 @@ Module mGraph
                 Else
                     bRGB = bRGB And &HFB
                 End If
-                jish = v_Palette.Entries(bRGB)
-                aBuf(index) = jish.R
-                aBuf(index + 1) = jish.G
-                aBuf(index + 2) = jish.B
+                clr = v_Palette.Entries(bRGB)
+                aBuf(index) = clr.R
+                aBuf(index + 1) = clr.G
+                aBuf(index + 2) = clr.B
                 index += 4
                 bits = bits >> 1
             Next n
@@ -188,16 +188,16 @@ Module mGraph
         Dim bits As Byte
         Dim aBuf(v_Width * v_height - 1) As Byte
         Dim aBmp(v_Width * v_height * 4 - 1) As Byte
-        Dim xim, i, p As Integer
+        Dim j, i, p As Integer
         Dim mask As Byte
-        Dim jish As Color
+        Dim clr As Color
         Dim bRGB As Byte
         mask = 1
-        ' Planar layout: three whole planes of width*height/8 bytes follow one another, and plane
-        ' rr sets bit rr of each pixel's index.
-        For rr As Integer = 0 To 2
+        ' Planar layout: three whole planes of width*height/8 bytes follow one another, and each
+        ' plane sets its own bit of each pixel's index, plane 0 the lowest.
+        For plane As Integer = 0 To 2
             p = 0
-            For xim = 0 To l - 1
+            For j = 0 To l - 1
                 bRGB = v_br.ReadByte()
                 bits = &H80
                 For i = 0 To 7
@@ -209,16 +209,16 @@ Module mGraph
                     bits = bits >> 1
                     p += 1
                 Next i
-            Next xim
+            Next j
             mask = mask << 1
-        Next rr
-        xim = 0
+        Next plane
+        j = 0
         For p = 0 To aBuf.Length - 1
-            jish = v_Palette.Entries(aBuf(p))
-            aBmp(xim) = jish.R
-            aBmp(xim + 1) = jish.G
-            aBmp(xim + 2) = jish.B
-            xim += 4
+            clr = v_Palette.Entries(aBuf(p))
+            aBmp(j) = clr.R
+            aBmp(j + 1) = clr.G
+            aBmp(j + 2) = clr.B
+            j += 4
         Next
 
         ReadBmp8F3 = Buf2Bmp(v_Width, v_height, PixelFormat.Format32bppRgb, aBmp)
@@ -232,14 +232,14 @@ Module mGraph
         Dim bits As Byte
         Dim aBuf(v_Width * v_height - 1) As Byte
         Dim aBmp(v_Width * v_height * 4 - 1) As Byte
-        Dim xim, i, m, p As Integer
+        Dim j, i, m, p As Integer
         Dim mask As Byte
-        Dim jish As Color
+        Dim clr As Color
         Dim bRGB As Byte
         mask = 1
-        For rr As Integer = 0 To 2
+        For plane As Integer = 0 To 2
             m = 0
-            For xim = 0 To l - 1
+            For j = 0 To l - 1
                 bRGB = v_br.ReadByte()
                 bits = &H80
                 For i = 0 To 7
@@ -251,10 +251,10 @@ Module mGraph
                     bits = bits >> 1
                     m += 1
                 Next i
-            Next xim
+            Next j
             mask = mask << 1
-        Next rr
-        xim = 0
+        Next plane
+        j = 0
         m = 0
         ' A fourth plane of the same size follows, and a set bit makes the pixel fully
         ' transparent.
@@ -263,18 +263,18 @@ Module mGraph
             bits = &H80
             For i = 0 To 7
 
-                jish = v_Palette.Entries(aBuf(m))
-                aBmp(xim) = jish.R
-                aBmp(xim + 1) = jish.G
-                aBmp(xim + 2) = jish.B
+                clr = v_Palette.Entries(aBuf(m))
+                aBmp(j) = clr.R
+                aBmp(j + 1) = clr.G
+                aBmp(j + 2) = clr.B
                 If bRGB And bits Then
-                    aBmp(xim + 3) = 0
+                    aBmp(j + 3) = 0
                 Else
-                    aBmp(xim + 3) = 255
+                    aBmp(j + 3) = 255
                 End If
                 bits = bits >> 1
                 m += 1
-                xim += 4
+                j += 4
             Next i
         Next p
         ReadBmp8F4 = Buf2Bmp(v_Width, v_height, PixelFormat.Format32bppArgb, aBmp)
@@ -285,11 +285,11 @@ Module mGraph
     Public Function ReadBmp84(ByVal v_br As BinaryReader, ByVal v_Palette As ColorPalette) As Bitmap
         Dim Buf() As Byte
         Dim c As Integer
-        Dim btFfg As Byte
+        Dim btFlag As Byte
         Dim m, n, jmp, i As Integer
         Dim k As Byte
         Dim Width, Height As Integer
-        Dim jish As Color
+        Dim clr As Color
         Width = v_br.ReadUInt16()
         ' Every run covers whole 4-pixel groups, so the width is rounded up to a multiple of 4 (37
         ' becomes 40). The bitmap keeps the padded width.
@@ -301,24 +301,24 @@ Module mGraph
         ' A run that passes the end of Buf, or reaches before its start, throws
         ' IndexOutOfRangeException, so the data must fill Buf exactly.
         Do While i < Buf.Length
-            btFfg = v_br.ReadByte()
-            If btFfg And &H80 Then
-                If btFfg And &H40 Then
-                    c = ((btFfg) And &HF) + 1
+            btFlag = v_br.ReadByte()
+            If btFlag And &H80 Then
+                If btFlag And &H40 Then
+                    c = ((btFlag) And &HF) + 1
                     ' Bits 4-5 plus one give 1 to 4 rows back, where a row is Width*4 bytes. The
                     ' low nibble plus one is the run in 4-pixel groups, so 4 to 64 pixels. For
                     ' example, &HD2 copies 12 pixels from two rows above.
-                    jmp = i - Width * (((btFfg And &H30) >> 4) + 1 << 2)
+                    jmp = i - Width * (((btFlag And &H30) >> 4) + 1 << 2)
                     For m = 1 To c << 4
                         Buf(i) = Buf(jmp)
                         jmp += 1
                         i += 1
                     Next m
                 Else
-                    c = ((btFfg) And &HF) + 1
+                    c = ((btFlag) And &HF) + 1
                     ' The source is 4 to 16 pixels back. The copy runs forward one byte at a time,
                     ' so a source that overlaps the destination repeats the pattern.
-                    jmp = i - (((btFfg And &H30) >> 4) + 1 << 4)
+                    jmp = i - (((btFlag And &H30) >> 4) + 1 << 4)
                     For m = 1 To c << 4
                         Buf(i) = Buf(jmp)
                         jmp += 1
@@ -329,11 +329,11 @@ Module mGraph
                 ' Literal: bits 4-6 plus one give the group count (1 to 8). The low nibble of this
                 ' byte is plane bit 2; in the next byte, the low nibble is plane bit 0 and the
                 ' high nibble is plane bit 1. Each holds 4 pixels, most significant bit first.
-                c = ((btFfg And &H70) >> 4) + 1
-                Rgb(2) = btFfg And &HF
-                btFfg = v_br.ReadByte()
-                Rgb(0) = btFfg And &HF
-                Rgb(1) = (btFfg And &HF0) >> 4
+                c = ((btFlag And &H70) >> 4) + 1
+                Rgb(2) = btFlag And &HF
+                btFlag = v_br.ReadByte()
+                Rgb(0) = btFlag And &HF
+                Rgb(1) = (btFlag And &HF0) >> 4
                 k = 8
                 For m = 0 To 3
                     n = 0
@@ -353,10 +353,10 @@ Module mGraph
                         n = n And &HFB
                     End If
 
-                    jish = v_Palette.Entries(n)
-                    Buf(i) = jish.R
-                    Buf(i + 1) = jish.G
-                    Buf(i + 2) = jish.B
+                    clr = v_Palette.Entries(n)
+                    Buf(i) = clr.R
+                    Buf(i + 1) = clr.G
+                    Buf(i + 2) = clr.B
                     i += 4
                     k >>= 1
                 Next m
@@ -394,17 +394,17 @@ Module mGraph
 
             fp = New FileStream(mTaiKou.monta_put, FileMode.Open)
             br = New BinaryReader(fp)
-            Dim indexL As Integer
-            Dim indN As Integer
-            indexL = v_Face And 3
+            Dim iSet As Integer
+            Dim iPart As Integer
+            iSet = v_Face And 3
             Dim nByte As Long
             Dim cnt As Integer
             ' Each face set (bits 0-1) takes 23184 bytes: 7680 + 7680 + 3072 + 3456 + 3*432, with
             ' the part tables in that order.
-            nByte = indexL * 23184
+            nByte = iSet * 23184
             cnt = 960
-            indN = (v_Face And &H3800) >> 11
-            fp.Seek(nByte + cnt * indN, 0)
+            iPart = (v_Face And &H3800) >> 11
+            fp.Seek(nByte + cnt * iPart, 0)
             ' ReadBmp883 uses 24 bytes per 64-pixel row, so these two 960-byte parts are rows 0-39
             ' and 40-79. They overwrite, so they must be read before the parts that are ORed on
             ' top.
@@ -412,17 +412,17 @@ Module mGraph
             nByte += 7680
 
             cnt = 960
-            indN = (v_Face And &H700%) >> 8
+            iPart = (v_Face And &H700%) >> 8
 
-            fp.Seek(nByte + cnt * indN, 0)
+            fp.Seek(nByte + cnt * iPart, 0)
             ReadBytes(br, aRawData, 960, cnt)
 
             nByte += 7680
 
             cnt = 384
-            indN = (v_Face And &HE0%) >> 5
+            iPart = (v_Face And &HE0%) >> 5
 
-            fp.Seek(nByte + cnt * indN, 0)
+            fp.Seek(nByte + cnt * iPart, 0)
             ' Bytes 528-911 are rows 22-37. ORing only sets index bits, so an overlay can add
             ' colour bits to the base but never clear them.
             ReadBytesOr(br, aRawData, 528, cnt)
@@ -430,23 +430,23 @@ Module mGraph
             nByte += 3072
 
             cnt = 432
-            indN = (v_Face And &H1C%) >> 2
-            fp.Seek(nByte + cnt * indN, 0)
+            iPart = (v_Face And &H1C%) >> 2
+            fp.Seek(nByte + cnt * iPart, 0)
             ' Bytes 1104-1535 are rows 46-63.
             ReadBytesOr(br, aRawData, 1104, cnt)
 
             nByte += 3456
 
             cnt = 432
-            ' This branch only runs for v_Face >= &H4000, so bits 14-15 are 1 to 3 and indN is 0
+            ' This branch only runs for v_Face >= &H4000, so bits 14-15 are 1 to 3 and iPart is 0
             ' to 2, matching the three 432-byte entries. Bytes 768-1199 are rows 32-49.
-            indN = CInt(v_Face >> 14) - 1
-            fp.Seek(nByte + cnt * indN, 0)
+            iPart = CInt(v_Face >> 14) - 1
+            fp.Seek(nByte + cnt * iPart, 0)
             ReadBytesOr(br, aRawData, 768, cnt)
 
             br.Close()
-            Dim mso As New MemoryStream(aRawData)
-            br = New BinaryReader(mso)
+            Dim ms As New MemoryStream(aRawData)
+            br = New BinaryReader(ms)
             GetFace = ReadBmp883(br, 64, 80, mTaiKou.aPalet(2))
             br.Close()
         End If
@@ -475,7 +475,6 @@ Module mGraph
     Public Function GetHime(ByVal v_Index As UInt16) As Bitmap
         Dim fp As FileStream
         Dim br As BinaryReader
-        Dim aRawData(1919) As Byte
         fp = New FileStream(mTaiKou.hime_put, FileMode.Open)
         br = New BinaryReader(fp)
         Dim l As Long = 1920 * v_Index
@@ -519,7 +518,7 @@ Module mGraph
             ' This tests the computed offset, not v_Offset. Ninja2 index 0 lands here, and so does
             ' Ninja8 index 2 (&H9FC0 + 2*1722 = &HAD34). Both read one 1-bit 56×82 image of 574
             ' bytes, which exactly fills the gap up to Tea at &HAF72.
-            If o = &HAD34& Then
+            If o = eGraph.Ninja2 Then
                 GetGraph = ReadBmp28(br, w, h, mTaiKou.aPalet(2))
             Else
                 GetGraph = ReadBmp883(br, w, h, mTaiKou.aPalet(2))
@@ -566,74 +565,70 @@ Module mGraph
         Dim br As BinaryReader
         Dim aRawData(32) As Byte
 
-        Dim gb, aa As Byte
+        Dim nLead, nTrail As Byte
         Dim idx As Integer
-        Dim cfp As String
+        Dim sFile As String
         Select Case v_Code
             ' &H81-&HAF lead bytes read pat_1 and &HB0-&HD8 lead bytes read pat_2, where indices
             ' restart from 1.
             Case 33072 To 44904
-                cfp = mTaiKou.pat_1
+                sFile = mTaiKou.pat_1
             Case 45104 To 55491
-                cfp = mTaiKou.pat_2
+                sFile = mTaiKou.pat_2
             Case Else
                 GetChar = Nothing
                 Exit Function
         End Select
-        gb = v_Code >> 8
-        aa = v_Code And &HFF
-        Select Case gb
+        nLead = v_Code >> 8
+        nTrail = v_Code And &HFF
+        Select Case nLead
             Case &H81
-                Select Case aa
+                Select Case nTrail
                     Case 48 To 57
-                        idx = aa - 48 + 1
+                        idx = nTrail - 48 + 1
                     Case 65 To 90
-                        idx = aa - 65 + 11
+                        idx = nTrail - 65 + 11
                     Case 97 To 122
-                        idx = aa - 97 + 37
+                        idx = nTrail - 97 + 37
                     Case 128 To 253
-                        idx = aa - 128 + 63
+                        idx = nTrail - 128 + 63
                     Case Else
                         idx = 8744
                 End Select
             Case &H82
-                If aa >= 160 And aa <= 243 Then
-                    idx = aa - 160 + 235
+                If nTrail >= 160 And nTrail <= 243 Then
+                    idx = nTrail - 160 + 235
                 Else
                     idx = 8744
                 End If
             Case &H83 To &HAF
-                If gb < &H91 Then
-                    idx = gb - &H81
-                Else
-                    idx = gb - &H81
-                End If
+                idx = nLead - &H81
                 ' Each lead byte has 188 slots, numbered from 1: 10 digits, 26 upper, 26 lower and
                 ' 126 from 128-253.
                 idx = idx * 188
-                Select Case aa
+                Select Case nTrail
                     Case 48 To 57
-                        idx = idx + aa - 48 + 591
+                        idx = idx + nTrail - 48 + 591
                     Case 65 To 90
-                        idx = idx + aa - 65 + 601
+                        idx = idx + nTrail - 65 + 601
                     Case 97 To 122
-                        idx = idx + aa - 97 + 627
+                        idx = idx + nTrail - 97 + 627
                     Case 128 To 253
-                        idx = idx + aa - 128 + 653
+                        idx = idx + nTrail - 128 + 653
                     Case Else
                         idx = 8744
                 End Select
             Case &HB0 To &HD8
-                idx = (gb - &HB0) * 188
-                Select Case aa
+                idx = (nLead - &HB0) * 188
+                Select Case nTrail
                     Case 48 To 57
-                        idx = idx + aa - 48 + 1
+                        idx = idx + nTrail - 48 + 1
                     Case 65 To 90
-                        idx = idx + aa - 65 + 11
+                        idx = idx + nTrail - 65 + 11
                     Case 97 To 122
-                        idx = idx + aa - 97 + 37
+                        idx = idx + nTrail - 97 + 37
                     Case 128 To 253
-                        idx = idx + aa - 128 + 63
+                        idx = idx + nTrail - 128 + 63
                     Case Else
                         idx = 8744
                 End Select
@@ -651,18 +646,18 @@ Module mGraph
             ' block of 18 spans 512 bytes. For idx 20: 28*20 + (20\18)*8 = 560 + 8 = 568.
             Dim l As Long = (28 * idx) + ((idx \ 18) << 3)
 
-            fp = New FileStream(cfp, FileMode.Open)
+            fp = New FileStream(sFile, FileMode.Open)
             br = New BinaryReader(fp)
             fp.Seek(l, SeekOrigin.Begin)
             ' The 28 bytes fill aRawData(2..29). ReadBmp28 reads 32 bytes for 16×16 at two bytes
             ' per row, so the top row (bytes 0-1) and the bottom row (30-31) stay blank. Reading
             ' past the end of the file throws EndOfStreamException.
-            For www As Integer = 2 To 29
-                aRawData(www) = br.ReadByte()
+            For i As Integer = 2 To 29
+                aRawData(i) = br.ReadByte()
             Next
             br.Close()
-            Dim ine As New MemoryStream(aRawData)
-            br = New BinaryReader(ine)
+            Dim ms As New MemoryStream(aRawData)
+            br = New BinaryReader(ms)
             GetChar = ReadBmp28(br, 16, 16, mTaiKou.aPalet(2))
             br.Close()
         End If
