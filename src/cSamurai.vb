@@ -330,10 +330,10 @@ Public Class cSamurai
     ''' </summary>
     Public Property vHorse() As UInt16
         Get
-            Return CUShort(100US * bHorse)
+            Return CUShort(uHorse * bHorse)
         End Get
         Set(ByVal value As UInt16)
-            bHorse = CByte(value \ 100US)
+            bHorse = CByte(value \ uHorse)
         End Set
     End Property
 
@@ -342,10 +342,10 @@ Public Class cSamurai
     ''' </summary>
     Public Property vRifle() As UInt16
         Get
-            Return CUShort(100US * bRifle)
+            Return CUShort(uRifle * bRifle)
         End Get
         Set(ByVal value As UInt16)
-            bRifle = CByte(value \ 100US)
+            bRifle = CByte(value \ uRifle)
         End Set
     End Property
 

@@ -64,7 +64,7 @@ Public Class cStrTab
             End If
         End Get
         Set(ByVal value As String)
-            Dim xCodePage As Boolean
+            Dim xPad As Boolean
             Dim xIdx As Integer
             Dim xEncode As System.Text.Encoding
             If CodePage = 0 Then
@@ -94,10 +94,10 @@ Public Class cStrTab
 
             ' From the first zero onward the slot is padded with spaces, and its last byte stays
             ' zero: "AB" in a 6-byte slot becomes "AB   ",0.
-            xCodePage = False
+            xPad = False
             For xIdx = fItem(v_Index) To fItem(v_Index + 1) - 2
-                If Data(xIdx) = 0 Then xCodePage = True
-                If xCodePage Then Data(xIdx) = &H20
+                If Data(xIdx) = 0 Then xPad = True
+                If xPad Then Data(xIdx) = &H20
             Next
             Data(fItem(v_Index + 1) - 1) = 0
             If CodePage = 0 Then

@@ -166,11 +166,11 @@ Public Class frmCastleVar
 
 
     Private Sub LoadList()
-        Dim Index As New cIdx(Me.aCastleVar.Length - 1)
+        Dim idx As New cIdx(Me.aCastleVar.Length - 1)
         lstCastleVar.Items.Clear()
         Dim I As Integer
         For I = 0 To Me.aCastleVar.Length - 1
-            lstCastleVar.Items.Add(Index.sPrefix(CUInt(I)) & Me.aCastleVar(I).sName)
+            lstCastleVar.Items.Add(idx.sPrefix(CUInt(I)) & Me.aCastleVar(I).sName)
         Next
     End Sub
 
@@ -222,12 +222,12 @@ Public Class frmCastleVar
         ' Level 3, or level 2 with chkType checked, uses the next graphic. For example, level 2
         ' checked shows graphic 3 and level 3 shows graphic 4.
         If numLv.Value > 2 Or (numLv.Value = 2 And chkType.Checked) Then
-            picCastle.Image = CType(mGraph.GetGraph(mGraph.eGraph.Castle, numLv.Value + 1), System.Drawing.Image)
+            picCastle.Image = mGraph.GetGraph(mGraph.eGraph.Castle, numLv.Value + 1)
         Else
-            picCastle.Image = CType(mGraph.GetGraph(mGraph.eGraph.Castle, numLv.Value), System.Drawing.Image)
+            picCastle.Image = mGraph.GetGraph(mGraph.eGraph.Castle, numLv.Value)
         End If
         ' For example, Product 20 at level 3 gives 10 + 20 * 3 = 70. The result must stay within
         ' numLimit's 0 to 255 range, or setting Value throws.
-        numLimit.Value = 10 + mTaiKou.aCastleFix(iCastle)(cCastleFix.eAttrib.Product) * numLv.Value
+        numLimit.Value = cCastleFix.CropBase + mTaiKou.aCastleFix(iCastle)(cCastleFix.eAttrib.Product) * numLv.Value
     End Sub
 End Class

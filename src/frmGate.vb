@@ -20,11 +20,11 @@ Public Class frmGate
         numTownY.Maximum = 255
 
         Dim i As Integer
-        Dim C As New cIdx(CUInt(UBound(mTaiKou.aGate)))
+        Dim idx As New cIdx(CUInt(UBound(mTaiKou.aGate)))
 
         Me.lstTown.Items.Clear()
         For i = 0 To UBound(mTaiKou.aGate)
-            Me.lstTown.Items.Add(C.sIndex(CUInt(i)))
+            Me.lstTown.Items.Add(idx.sIndex(CUInt(i)))
         Next
 
         ' This raises SelectedIndexChanged, which fills the fields.

@@ -106,11 +106,11 @@ Public Class frmGirl
     End Sub
 
     Private Sub LoadList()
-        Dim aIDX As New cIdx(aGirl.Length - 1)
+        Dim idx As New cIdx(aGirl.Length - 1)
         Dim I As Integer
         lstGirl.Items.Clear()
         For I = 0 To aGirl.Length - 1
-            lstGirl.Items.Add(aIDX.sPrefix(I) & aGirl(I).sName)
+            lstGirl.Items.Add(idx.sPrefix(I) & aGirl(I).sName)
         Next I
         ' Setting SelectedIndex raises SelectedIndexChanged, which fills the detail controls. On
         ' the first load this selects entry 0.

@@ -20,27 +20,27 @@ Public Class frmItemList
         LoadList()
     End Sub
     Private Sub LoadList(Optional ByVal v_Sel As Integer = 0)
-        Dim nIdx As New cIdx(aItem.Length - 1)
+        Dim idx As New cIdx(aItem.Length - 1)
         lvwItem.Items.Clear()
-        Dim I As Integer, item As ListViewItem, j As cItem
+        Dim I As Integer, item As ListViewItem, pItem As cItem
         For I = 0 To aItem.Length - 1
-            j = aItem(I)
+            pItem = aItem(I)
             item = New ListViewItem
-            item.Text = nIdx.sIndex(I)
+            item.Text = idx.sIndex(I)
             ' The array index is kept in the Tag so it still names the item after the list is
             ' sorted.
             item.SubItems(0).Tag = I
-            item.SubItems.Add(j.sName)
-            item.SubItems.Add(mTaiKou.sOwner(j.Owner))
-            item.SubItems(2).Tag = j.Owner
-            item.SubItems.Add(mTaiKou.aItemType(j(cItem.eAttrib.Type)))
-            item.SubItems(3).Tag = j(cItem.eAttrib.Type)
-            item.SubItems.Add(mTaiKou.aCheck(j(cItem.eAttrib.Assay)))
-            item.SubItems(4).Tag = j(cItem.eAttrib.Assay)
-            item.SubItems.Add(j(cItem.eAttrib.Value))
-            item.SubItems(5).Tag = j(cItem.eAttrib.Value)
-            item.SubItems.Add(j.Price)
-            item.SubItems(6).Tag = j.Price
+            item.SubItems.Add(pItem.sName)
+            item.SubItems.Add(mTaiKou.sOwner(pItem.Owner))
+            item.SubItems(2).Tag = pItem.Owner
+            item.SubItems.Add(mTaiKou.aItemType(pItem(cItem.eAttrib.Type)))
+            item.SubItems(3).Tag = pItem(cItem.eAttrib.Type)
+            item.SubItems.Add(mTaiKou.aCheck(pItem(cItem.eAttrib.Assay)))
+            item.SubItems(4).Tag = pItem(cItem.eAttrib.Assay)
+            item.SubItems.Add(pItem(cItem.eAttrib.Value))
+            item.SubItems(5).Tag = pItem(cItem.eAttrib.Value)
+            item.SubItems.Add(pItem.Price)
+            item.SubItems(6).Tag = pItem.Price
             lvwItem.Items.Add(item)
         Next
         For I = 0 To lvwItem.Items.Count - 1
@@ -69,8 +69,8 @@ Public Class frmItemList
             Dim f As New frmItemItem
             ' Row order can differ from array order after sorting, so the index comes from the
             ' Tag.
-            Dim v_Pos As Integer = lvwItem.SelectedItems(0).SubItems(0).Tag
-            f.pItem = aItem(v_Pos)
+            Dim iPos As Integer = lvwItem.SelectedItems(0).SubItems(0).Tag
+            f.pItem = aItem(iPos)
             f.ShowDialog()
 
             If f.Save Then
@@ -80,14 +80,14 @@ Public Class frmItemList
                 Dim fs As New FileStream(File, FileMode.Open)
                 Dim bw As New BinaryWriter(fs)
                 fs.Seek(Offset, SeekOrigin.Begin)
-                Dim i As cItem
-                For Each i In aItem
-                    i.Write(bw)
+                Dim pItem As cItem
+                For Each pItem In aItem
+                    pItem.Write(bw)
                 Next
                 bw.Close()
                 ' Rebuilding refreshes every cell; passing the array index reselects the edited
                 ' item.
-                LoadList(v_Pos)
+                LoadList(iPos)
             End If
             f.Dispose()
         End If

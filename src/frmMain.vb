@@ -670,21 +670,15 @@ Public Class frmMain
 
     Private Sub txtTaskType_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtTaskType.Click
 
-        Dim sName As String
-        Dim aList As cStrTab
         Dim iCode As Integer
         Dim iIndex As Integer
-
-
-        sName = "任务类别"
-        aList = mTaiKou.aUserTask
 
         iIndex = mTaiKou.iUser
         ' The value read here is offered in the picker, and whatever it holds afterwards is
         ' written back, even when nothing was chosen.
         iCode = mTaiKou.aUser(iIndex).vTaskType(cUser.eTaskType.Type)
 
-        mCombo.ShowCombo(sName, aList, iCode, txtTaskType.Text)
+        mCombo.ShowCombo("任务类别", mTaiKou.aUserTask, iCode, txtTaskType.Text)
 
         mTaiKou.aUser(iIndex).vTaskType(cUser.eTaskType.Type) = iCode
 
@@ -696,7 +690,6 @@ Public Class frmMain
 
     Private Sub txtTaskTarget_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtTaskTarget.Click
 
-        Dim sName As String
         Dim iCode As Integer
         Dim iIndex As Integer
 
@@ -715,9 +708,7 @@ Public Class frmMain
                 Case 14
                     mTaiKou.SelSamurai(iCode, txtTaskTarget.Text)
                 Case Else
-                    sName = "任务目标"
-
-                    mCombo.ShowCombo(sName, iCode, txtTaskTarget.Text)
+                    mCombo.ShowCombo("任务目标", iCode, txtTaskTarget.Text)
 
             End Select
         End With
@@ -730,7 +721,6 @@ Public Class frmMain
 
     Private Sub txtTaskData2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtTaskData2.Click
 
-        Dim sName As String
         Dim iCode As Integer
         Dim iIndex As Integer
 
@@ -747,9 +737,7 @@ Public Class frmMain
                         mTaiKou.SelOrg(iCode, txtTaskData2.Text)
                     End If
                 Case Else
-                    sName = "任务数据"
-
-                    mCombo.ShowCombo(sName, iCode, txtTaskData2.Text)
+                    mCombo.ShowCombo("任务数据", iCode, txtTaskData2.Text)
             End Select
         End With
 
@@ -778,19 +766,13 @@ Public Class frmMain
 
     Private Sub txtWeather_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtWeather.Click
 
-        Dim sName As String
-        Dim aList As cTxtTab
         Dim iCode As Integer
         Dim iIndex As Integer
-
-
-        sName = "天气"
-        aList = aWeather
 
         iIndex = mTaiKou.iUser
         iCode = mTaiKou.aUser(iIndex).Weather
 
-        mCombo.ShowCombo(sName, aList, iCode, txtWeather.Text)
+        mCombo.ShowCombo("天气", aWeather, iCode, txtWeather.Text)
 
         mTaiKou.aUser(iIndex).Weather = iCode
 
@@ -798,19 +780,13 @@ Public Class frmMain
 
     Private Sub txtMapType_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtMapType.Click
 
-        Dim sName As String
-        Dim aList As cTxtTab
         Dim iCode As Integer
         Dim iIndex As Integer
-
-
-        sName = "当前地图"
-        aList = aMapType
 
         iIndex = mTaiKou.iUser
         iCode = mTaiKou.aUser(iIndex).MapType
 
-        mCombo.ShowCombo(sName, aList, iCode, txtMapType.Text)
+        mCombo.ShowCombo("当前地图", aMapType, iCode, txtMapType.Text)
 
         mTaiKou.aUser(iIndex).MapType = iCode
 
@@ -818,19 +794,13 @@ Public Class frmMain
 
     Private Sub txtJpMap_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtJpMap.Click
 
-        Dim sName As String
-        Dim aList As cTxtTab
         Dim iCode As Integer
         Dim iIndex As Integer
-
-
-        sName = "日本地图"
-        aList = aJpMap
 
         iIndex = mTaiKou.iUser
         iCode = mTaiKou.aUser(iIndex).JpMap
 
-        mCombo.ShowCombo(sName, aList, iCode, txtJpMap.Text)
+        mCombo.ShowCombo("日本地图", aJpMap, iCode, txtJpMap.Text)
 
         mTaiKou.aUser(iIndex).JpMap = iCode
 
@@ -838,19 +808,13 @@ Public Class frmMain
 
     Private Sub txtAbsent_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtAbsent.Click
 
-        Dim sName As String
-        Dim aList As cTxtTab
         Dim iCode As Integer
         Dim iIndex As Integer
-
-
-        sName = "连续缺勤"
-        aList = aAbsent
 
         iIndex = mTaiKou.iUser
         iCode = mTaiKou.aUser(iIndex).vTaskState(cUser.eTaskState.Absent)
 
-        mCombo.ShowCombo(sName, aList, iCode, txtAbsent.Text)
+        mCombo.ShowCombo("连续缺勤", aAbsent, iCode, txtAbsent.Text)
 
         mTaiKou.aUser(iIndex).vTaskState(cUser.eTaskState.Absent) = iCode
 
@@ -858,19 +822,13 @@ Public Class frmMain
 
     Private Sub txtEvent_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtEvent.Click
 
-        Dim sName As String
-        Dim aList As cTxtTab
         Dim iCode As Integer
         Dim iIndex As Integer
-
-
-        sName = "事件名称"
-        aList = aEvent
 
         iIndex = mTaiKou.iUser
         iCode = mTaiKou.aUser(iIndex).EventNum
 
-        mCombo.ShowCombo(sName, aList, iCode, txtEvent.Text)
+        mCombo.ShowCombo("事件名称", aEvent, iCode, txtEvent.Text)
 
         mTaiKou.aUser(iIndex).EventNum = iCode
 

@@ -4,36 +4,36 @@ Public Class frmMenu
     ' 加载
     Private Sub frmMenu_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Sized from the last menu index so every list label gets a matching index prefix.
-        Dim cIdx As New cIdx(mTaiKou.aMenu.Length - 1)    ' 索引前缀类
+        Dim idx As New cIdx(mTaiKou.aMenu.Length - 1)    ' 索引前缀类
         Dim i As Integer
         lvwText.Columns.Clear()
         lvwText.Columns.Add("序号", 62)
         lvwText.Columns.Add("文本", 152)
         lstMenu.Items.Clear()
         For i = 0 To mTaiKou.aMenu.Length - 1
-            lstMenu.Items.Add(cIdx.sIndex(i))
+            lstMenu.Items.Add(idx.sIndex(i))
         Next
     End Sub
     ' 切换
     Private Sub lstMenu_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstMenu.SelectedIndexChanged
         iMenu = lstMenu.SelectedIndex
-        Dim cMenu As cMenu = mTaiKou.aMenu(iMenu)
+        Dim pMenu As cMenu = mTaiKou.aMenu(iMenu)
         Dim i As Integer
         Dim lvwi As ListViewItem
-        Dim cIdx As cIdx
-        txtColumn.Text = cMenu.Column
-        txtRow.Text = cMenu.Row
-        cIdx = New cIdx(cMenu.sItem.Length - 1)
+        Dim idx As cIdx
+        txtColumn.Text = pMenu.Column
+        txtRow.Text = pMenu.Row
+        idx = New cIdx(pMenu.sItem.Length - 1)
         lvwText.Items.Clear()
-        For i = 0 To cMenu.sItem.Length - 1
+        For i = 0 To pMenu.sItem.Length - 1
             lvwi = New ListViewItem()
-            lvwi.Text = cIdx.sIndex(i)
-            lvwi.SubItems.Add(cMenu.sItem(i))
+            lvwi.Text = idx.sIndex(i)
+            lvwi.SubItems.Add(pMenu.sItem(i))
             lvwText.Items.Add(lvwi)
         Next
         ' 选中上次选中的项
-        If iItem > cMenu.sItem.Length - 1 Then
-            iItem = cMenu.sItem.Length - 1
+        If iItem > pMenu.sItem.Length - 1 Then
+            iItem = pMenu.sItem.Length - 1
         End If
         ' Selecting the row raises lvwText_SelectedIndexChanged, which fills the text box and
         ' enables saving.
@@ -55,9 +55,9 @@ Public Class frmMenu
         mTaiKou.aLump(iMenu).Buffer = mTaiKou.aMenu(iMenu).Write
         cLump.Write(mTaiKou.menu_dat, mTaiKou.aLump)
         ' 刷新
-        Dim cMenu As cMenu = mTaiKou.aMenu(iMenu)
-        txtColumn.Text = cMenu.Column
-        txtRow.Text = cMenu.Row
+        Dim pMenu As cMenu = mTaiKou.aMenu(iMenu)
+        txtColumn.Text = pMenu.Column
+        txtRow.Text = pMenu.Row
         lvwText.Items(iItem).SubItems(1).Text = txtItem.Text
     End Sub
 End Class

@@ -77,10 +77,10 @@ Public Class frmMsg
         ' The file is read once here; later saves rewrite it from this array.
         aLump = cLump.Read(mTaiKou.message_dat)
         Dim i As Integer
-        Dim cIdx As New cIdx(aLump.Length - 1)    ' 索引前缀类
+        Dim idx As New cIdx(aLump.Length - 1)    ' 索引前缀类
         lstLump.Items.Clear()
         For i = 0 To aLump.Length - 1
-            lstLump.Items.Add(cIdx.sPrefix(i) & aCategory(i))
+            lstLump.Items.Add(idx.sPrefix(i) & aCategory(i))
         Next
         ' iLump starts at 0; setting SelectedIndex raises lstLump_SelectedIndexChanged, which
         ' fills the message list.
@@ -94,11 +94,11 @@ Public Class frmMsg
         aMsg = cMsg.Read(aLump(iLump).Buffer)
         Dim i As Integer
         Dim lvwi As ListViewItem
-        Dim cIdx As New cIdx(aMsg.Length - 1)    ' 索引前缀类
+        Dim idx As New cIdx(aMsg.Length - 1)    ' 索引前缀类
         lvwMsg.Items.Clear()
         For i = 0 To aMsg.Length - 1
             lvwi = New ListViewItem()
-            lvwi.Text = cIdx.sIndex(i)
+            lvwi.Text = idx.sIndex(i)
             lvwi.SubItems.Add(aMsg(i).Text)
             lvwMsg.Items.Add(lvwi)
         Next

@@ -199,18 +199,18 @@ Public Class frmOrg
     Private Sub SaveFile()
         ' 打开数据流
         Dim fs As New System.IO.FileStream(File, System.IO.FileMode.Open)
-        Dim br As New System.IO.BinaryWriter(fs)
+        Dim bw As New System.IO.BinaryWriter(fs)
 
         ' 设置数据流指针
         fs.Seek(Offset, IO.SeekOrigin.Begin)
 
         ' ** 保存数据 **
-        For Each n As cOrg In aOrg
-            n.Write(br)
+        For Each o As cOrg In aOrg
+            o.Write(bw)
         Next
 
         ' 关闭数据流
-        br.Close()
+        bw.Close()
     End Sub
 
     Private Sub txtHead_Click( _

@@ -44,10 +44,10 @@ Public Class frmSamuraiItem
         Me.numSalary.Maximum = Byte.MaxValue
         Me.numSoldier.Maximum = UShort.MaxValue
         ' Horses and rifles step in hundreds. For example, 255 * 100 gives a top value of 25500.
-        Me.numHorseQty.Maximum = Byte.MaxValue * 100
-        Me.numHorseQty.Increment = 100
-        Me.numRifleQty.Maximum = Byte.MaxValue * 100
-        Me.numRifleQty.Increment = 100
+        Me.numHorseQty.Maximum = Byte.MaxValue * cSamurai.uHorse
+        Me.numHorseQty.Increment = cSamurai.uHorse
+        Me.numRifleQty.Maximum = Byte.MaxValue * cSamurai.uRifle
+        Me.numRifleQty.Increment = cSamurai.uRifle
         Me.numMorale.Maximum = Byte.MaxValue
         ' Compatibility type range is 0 to 15.
         Me.numType.Maximum = 15
@@ -250,10 +250,10 @@ Public Class frmSamuraiItem
             ' castle's fixed map and coordinates. Otherwise the source position is left as it was.
             ' GoHome copies this source position into the destination.
             If (.Home < aCastleFix.Length) Then
-                Dim stTmp As cCastleFix = aCastleFix(.Home)
-                Me.numSrcMap.Value = stTmp.Map
-                Me.numSrcX.Value = stTmp.X
-                Me.numSrcY.Value = stTmp.Y
+                Dim cf As cCastleFix = aCastleFix(.Home)
+                Me.numSrcMap.Value = cf.Map
+                Me.numSrcX.Value = cf.X
+                Me.numSrcY.Value = cf.Y
             End If
         End With
     End Sub

@@ -133,7 +133,7 @@ Public Class frmSamuraiList
 
     Private Sub LoadList(ByVal v_Sel As Integer)
         ' The indexer is sized to the last array index and supplies each row's number text.
-        Dim iIdx As cIdx = New cIdx(aSamurai.Length - 1)
+        Dim idx As cIdx = New cIdx(aSamurai.Length - 1)
 
         lvwSamurai.Items.Clear()
 
@@ -145,7 +145,7 @@ Public Class frmSamuraiList
             pLvi = New ListViewItem
             ' Order is the position recorded when the view last changed while the list was sorted.
             pLvi.Tag = pSamurai.Order
-            pLvi.Text = iIdx.sIndex(iCnt)
+            pLvi.Text = idx.sIndex(iCnt)
             ' The Tag holds the array index, not the list position, so selecting, editing and
             ' reselecting still find the right record after the rows are sorted.
             pLvi.SubItems(0).Tag = iCnt                                 '数据偏移号

@@ -15,11 +15,11 @@ Public Class frmSite
         numX.Maximum = &HFF
         numY.Maximum = &HFF
 
-        Dim cI As cIdx = New cIdx(aSite.Length - 1)
+        Dim idx As cIdx = New cIdx(aSite.Length - 1)
 
         lstSite.Items.Clear()
         For i = 0 To aSite.Length - 1
-            lstSite.Items.Add(cI.sIndex(i))
+            lstSite.Items.Add(idx.sIndex(i))
         Next
         lstSite.SelectedIndex = iSite
     End Sub
@@ -58,18 +58,18 @@ Public Class frmSite
     End Sub
     Private Sub SaveFile()
         '保存文件
-        Dim sS As FileStream = New FileStream(main_exe, FileMode.Open)
-        Dim bS As BinaryWriter = New BinaryWriter(sS)
+        Dim fs As FileStream = New FileStream(main_exe, FileMode.Open)
+        Dim bw As BinaryWriter = New BinaryWriter(fs)
 
         '指针定位
-        sS.Seek(fSite, SeekOrigin.Begin)
+        fs.Seek(fSite, SeekOrigin.Begin)
 
-        Dim cSt As cSite
-        For Each cSt In aSite
-            cSt.Write(bS)
+        Dim pSite As cSite
+        For Each pSite In aSite
+            pSite.Write(bw)
         Next
 
-        bS.Close()
+        bw.Close()
 
     End Sub
 

@@ -21,23 +21,23 @@ Public Class frmStrTab
 		' Tables are taken from aStrTab starting at 1, so list position 0 maps to aStrTab.Item(1).
 		iStrTab = lstStrTab.SelectedIndex + 1
 
-		Dim str_tab As cStrTab = aStrTab.Item(iStrTab)
-		Dim idx As New cIdx(str_tab.Count - 1)
+		Dim pStrTab As cStrTab = aStrTab.Item(iStrTab)
+		Dim idx As New cIdx(pStrTab.Count - 1)
 
 		lvwStrTab.Items.Clear()
 
 		Dim lvwItem As ListViewItem
 		Dim i As Integer
-		For i = 0 To str_tab.Count - 1
+		For i = 0 To pStrTab.Count - 1
 			lvwItem = New ListViewItem
 			lvwItem.Text = idx.sIndex(i)
-			lvwItem.SubItems.Add(str_tab.Item(i))
+			lvwItem.SubItems.Add(pStrTab.Item(i))
 			lvwStrTab.Items.Add(lvwItem)
 		Next
 
 		' iText is kept from the previously shown table, so limit it to this table's last entry.
-		If iText > (str_tab.Count() - 1) Then
-			iText = str_tab.Count() - 1
+		If iText > (pStrTab.Count() - 1) Then
+			iText = pStrTab.Count() - 1
 		End If
 
 		' Selecting raises lvwStrTab_SelectedIndexChanged, which fills the text, hex, offset and
@@ -48,36 +48,36 @@ Public Class frmStrTab
 
 
 	Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
-		Dim s_tab As cStrTab = aStrTab.Item(iStrTab)
-		s_tab.Item(iText) = txtText.Text
+		Dim pStrTab As cStrTab = aStrTab.Item(iStrTab)
+		pStrTab.Item(iText) = txtText.Text
 
 		Call SaveFile()
 
-		lvwStrTab.Items(iText).SubItems(1).Text = s_tab.Item(iText)
-		txtText.Text = s_tab.Item(iText)
-		txtBuffer.Text = Byte2Hex(s_tab.Buffer(iText))
+		lvwStrTab.Items(iText).SubItems(1).Text = pStrTab.Item(iText)
+		txtText.Text = pStrTab.Item(iText)
+		txtBuffer.Text = Byte2Hex(pStrTab.Buffer(iText))
 
 	End Sub
 
 	Private Sub SaveFile()
-		Dim m_writer As IO.BinaryWriter
-		Dim m_stream As New IO.FileStream(main_exe, IO.FileMode.Open)
-		m_writer = New IO.BinaryWriter(m_stream)
-		aStrTab(iStrTab).Write(m_writer)
-		m_writer.Close()
+		Dim bw As IO.BinaryWriter
+		Dim fs As New IO.FileStream(main_exe, IO.FileMode.Open)
+		bw = New IO.BinaryWriter(fs)
+		aStrTab(iStrTab).Write(bw)
+		bw.Close()
 	End Sub
 
 	Private Sub lvwStrTab_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles lvwStrTab.SelectedIndexChanged
 		If lvwStrTab.SelectedIndices.Count > 0 Then
 			iText = lvwStrTab.SelectedIndices.Item(0)
 
-			Dim s_tab As cStrTab = aStrTab.Item(iStrTab)
+			Dim pStrTab As cStrTab = aStrTab.Item(iStrTab)
 
-			txtText.Text = s_tab.Item(iText)
-			txtBuffer.Text = Byte2Hex(s_tab.Buffer(iText))
+			txtText.Text = pStrTab.Item(iText)
+			txtBuffer.Text = Byte2Hex(pStrTab.Buffer(iText))
 
-			txtFrom.Text = "&H" & Hex$(s_tab.From(iText))
-			txtLength.Text = CStr(s_tab.Length(iText))
+			txtFrom.Text = "&H" & Hex$(pStrTab.From(iText))
+			txtLength.Text = CStr(pStrTab.Length(iText))
 
 			' Save stays disabled until an entry is selected.
 			btnSave.Enabled = True

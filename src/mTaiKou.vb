@@ -449,16 +449,16 @@ Module mTaiKou
 		Next
 		br.Close()
 	End Sub
-#Region "枚举变量(source)"
+#Region "枚举变量"
 	''' <summary>
 	''' 1 selects the first save slot. Slot 0 is the main.exe data used when Predefine is set.
 	''' </summary>
 	Public iUser As Integer = 1
 #End Region
-#Region "全局实例(source)"
+#Region "全局实例"
 	Public aUser(5) As cUser
 #End Region
-#Region "缓存变量(source)"
+#Region "缓存变量"
 	Public aSiteBg(5) As UInt32
 	Public aHouseBg(8) As UInt32
 	Public aLump() As cLump
@@ -615,7 +615,7 @@ Module mTaiKou
 		v_Text = sToff(v_Index)
 	End Sub
 #End Region 'UI选择窗体
-#Region "Get和Set的常用函数(source)"
+#Region "Get和Set的常用函数"
 	Public Function GetTown(ByVal v_Map As Integer) As Byte
 		Dim i, x, y As Integer
 		GetTown = 255
@@ -696,21 +696,20 @@ Module mTaiKou
 				SelSamurai(pTarget, v_Text)
 				v_Target = CByte(pTarget)
 			Case Else
-				Dim v_Caption As String = "任务目标"
 				pTarget = v_Target
 				' Other types fall back to a plain numeric picker, and CByte throws if it returns
 				' a value outside 0 to 255.
-				ShowCombo(v_Caption, pTarget, v_Text)
+				ShowCombo("任务目标", pTarget, v_Text)
 				v_Target = CByte(pTarget)
 		End Select
 	End Sub
 	Public Function sOwner(ByVal v_Index As UInt16) As String
 		' Owners below 300 are samurai, and 300 and above are celebrities offset by 300, so 305 is
 		' celebrity 5.
-		If v_Index < 300 Then
+		If v_Index < cItem.ToffBase Then
 			Return sSamurai(v_Index)
 		Else
-			Return sToff(CUShort(v_Index - 300))
+			Return sToff(v_Index - cItem.ToffBase)
 		End If
 	End Function
 	Public Sub SelOwner(ByRef v_Index As UInt16, ByRef v_Text As String)
@@ -722,14 +721,14 @@ Module mTaiKou
 				' CUShort throws if the picker returns a negative index.
 				v_Index = CUShort(pSamurai)
 			Case vbNo
-				pToff = v_Index - 300
+				pToff = CInt(v_Index) - cItem.ToffBase
 				SelToff(pToff, v_Text)
 				' A returned 255 is stored unshifted and so reads back as samurai 255. Any other
 				' celebrity index is shifted up by 300. Cancel leaves v_Index unchanged.
 				If pToff = 255 Then
 					v_Index = CUShort(pToff)
 				Else
-					v_Index = CUShort(pToff + 300)
+					v_Index = CUShort(pToff + cItem.ToffBase)
 				End If
 		End Select 'v_Index取值（0至299武将，300以上名人）
 		v_Text = sOwner(v_Index)
