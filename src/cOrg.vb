@@ -59,10 +59,10 @@ Public Class cOrg
   ''' </summary>
   Default Public Property vTitle(ByVal v_Start As eTitle) As Byte
     Get
-      vTitle = CByte(mBit.GetBit(bTitle, CInt(v_Start), 4))
+      vTitle = CByte(mBit.GetBit(bTitle, v_Start, 4))
     End Get
     Set(ByVal Value As Byte)
-      mBit.SetBit(bTitle, CInt(v_Start), 4, Value)
+      mBit.SetBit(bTitle, v_Start, 4, Value)
     End Set
   End Property
 
@@ -82,21 +82,21 @@ Public Class cOrg
     Get
       Select Case v_Start
         Case eForeign.Amity
-          vForeign = CByte(mBit.GetBit(aForeign(v_Index), CInt(v_Start), 3))
+          vForeign = CByte(mBit.GetBit(aForeign(v_Index), v_Start, 3))
         Case eForeign.Marry
-          vForeign = CByte(mBit.GetBit(aForeign(v_Index), CInt(v_Start), 1))
+          vForeign = CByte(mBit.GetBit(aForeign(v_Index), v_Start, 1))
         Case Else
-          vForeign = CByte(mBit.GetBit(aForeign(v_Index), CInt(v_Start), 2))
+          vForeign = CByte(mBit.GetBit(aForeign(v_Index), v_Start, 2))
       End Select
     End Get
     Set(ByVal Value As Byte)
       Select Case v_Start
         Case eForeign.Amity
-          mBit.SetBit(aForeign(v_Index), CInt(v_Start), 3, Value)
+          mBit.SetBit(aForeign(v_Index), v_Start, 3, Value)
         Case eForeign.Marry
-          mBit.SetBit(aForeign(v_Index), CInt(v_Start), 1, Value)
+          mBit.SetBit(aForeign(v_Index), v_Start, 1, Value)
         Case Else
-          mBit.SetBit(aForeign(v_Index), CInt(v_Start), 2, Value)
+          mBit.SetBit(aForeign(v_Index), v_Start, 2, Value)
       End Select
     End Set
   End Property

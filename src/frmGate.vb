@@ -72,7 +72,7 @@ Public Class frmGate
 
         ' The whole table is rewritten in array order from offset fGate, not only the edited
         ' entry.
-        FS.Seek(CLng(mTaiKou.fGate), SeekOrigin.Begin)
+        FS.Seek(mTaiKou.fGate, SeekOrigin.Begin)
 
         For Each T As cGate In mTaiKou.aGate
             T.Write(BW)

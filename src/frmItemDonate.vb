@@ -3,18 +3,18 @@ Public Class frmItemDonate
     Private Sub frmItemDonate_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Maximum is raised before Value is set, because a Value above the default maximum of 100
         ' throws; 65535 keeps Convert.ToUInt16 from overflowing.
-        numType0.Maximum = CType(65535, Decimal)
-        numType1.Maximum = CType(65535, Decimal)
-        numType2.Maximum = CType(65535, Decimal)
-        numType3.Maximum = CType(65535, Decimal)
-        numType4.Maximum = CType(65535, Decimal)
-        numType5.Maximum = CType(65535, Decimal)
-        numType0.Value = CType(mTaiKou.aItemDonate(0), Decimal)
-        numType1.Value = CType(mTaiKou.aItemDonate(1), Decimal)
-        numType2.Value = CType(mTaiKou.aItemDonate(2), Decimal)
-        numType3.Value = CType(mTaiKou.aItemDonate(3), Decimal)
-        numType4.Value = CType(mTaiKou.aItemDonate(4), Decimal)
-        numType5.Value = CType(mTaiKou.aItemDonate(5), Decimal)
+        numType0.Maximum = 65535
+        numType1.Maximum = 65535
+        numType2.Maximum = 65535
+        numType3.Maximum = 65535
+        numType4.Maximum = 65535
+        numType5.Maximum = 65535
+        numType0.Value = mTaiKou.aItemDonate(0)
+        numType1.Value = mTaiKou.aItemDonate(1)
+        numType2.Value = mTaiKou.aItemDonate(2)
+        numType3.Value = mTaiKou.aItemDonate(3)
+        numType4.Value = mTaiKou.aItemDonate(4)
+        numType5.Value = mTaiKou.aItemDonate(5)
     End Sub
 
     Private Sub btnSave_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSave.Click

@@ -20,11 +20,11 @@ Module mBit
     End Sub
     Public Function GetBit(ByVal v_data() As Byte, ByVal v_Start As Integer) As Byte
         ' Bit n is bit n Mod 8 of byte n \ 8, low bit first. Bit 10 is bit 2 of byte 1.
-        Return v_data(v_Start >> 3) >> ((v_Start And 7) And 7) And 1
+        Return v_data(v_Start >> 3) >> (v_Start And 7) And 1
     End Function
     Public Sub SetBit(ByVal v_data() As Byte, ByVal v_Start As Integer, ByVal v_Value As Byte)
         Dim i As Integer
-        Dim mask As Byte = 1 << ((v_Start) And 7)
+        Dim mask As Byte = 1 << (v_Start And 7)
         i = v_Start >> 3
 
         If (v_Value And 1) <> 0 Then
