@@ -31,7 +31,7 @@ Public Class cMenu
   ' Function to write data
   Public Function Write() As Byte()
     Dim Buffer() As Byte
-    Dim bwo As System.IO.BinaryWriter
+    Dim bw As System.IO.BinaryWriter
     Dim BufferCol As Microsoft.VisualBasic.Collection
     Dim Index As Integer
     Dim ms As System.IO.MemoryStream
@@ -58,16 +58,16 @@ Public Class cMenu
 
     ' Get output stream
     ms = New System.IO.MemoryStream(Size)
-    bwo = New System.IO.BinaryWriter(ms)
-    bwo.Write(Column)
-    bwo.Write(Row)
+    bw = New System.IO.BinaryWriter(ms)
+    bw.Write(Column)
+    bw.Write(Row)
     ' Write array to output stream
     For Index = 1 To BufferCol.Count
-      bwo.Write(BufferCol(Index))
+      bw.Write(BufferCol(Index))
     Next
     ' Capacity equals Size and exactly Size bytes are written, so GetBuffer returns just the
     ' written data.
     Write = ms.GetBuffer()
-    bwo.Close()
+    bw.Close()
   End Function
 End Class

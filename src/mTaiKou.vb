@@ -479,18 +479,18 @@ Module mTaiKou
 #Region "选择窗体"
 	Public Function sOrg(ByVal v_Index As Byte) As String
 		Dim pHead As Integer
-		Dim v_User As cUser
+		Dim pUser As cUser
 		' In predefined mode names come from the main.exe slot, otherwise from the selected save
 		' slot. An out-of-range organisation or head index falls back to the number as text.
 		If Predefine Then
-			v_User = aUser(0)
+			pUser = aUser(0)
 		Else
-			v_User = aUser(iUser)
+			pUser = aUser(iUser)
 		End If
-		If v_Index < v_User.aOrg.Length Then
-			pHead = v_User.aOrg(v_Index).Head
-			If pHead < v_User.aSamurai.Length Then
-				sOrg = v_User.aSamurai(pHead).sFull
+		If v_Index < pUser.aOrg.Length Then
+			pHead = pUser.aOrg(v_Index).Head
+			If pHead < pUser.aSamurai.Length Then
+				sOrg = pUser.aSamurai(pHead).sFull
 			Else
 				sOrg = CStr(v_Index)
 			End If
@@ -508,19 +508,19 @@ Module mTaiKou
 		End If
 	End Function
 	Public Sub SelOrg(ByRef v_Index As Integer, ByRef v_Text As String)
-		Dim v_User As cUser = aUser(iUser)
+		Dim pUser As cUser = aUser(iUser)
 		If Predefine Then
 			Dim A_Org As New cTxtTab
 			Dim i As Integer
-			For i = v_User.aOrg.Length - 1 To 0 Step -1
+			For i = pUser.aOrg.Length - 1 To 0 Step -1
 				A_Org(i) = sOrg(CByte(i))
 			Next
 			ShowCombo("势力", A_Org, v_Index, v_Text)
 		Else
 			Dim frm As New frmOrg
-			frm.File = v_User.File
-			frm.Offset = v_User.fOrg
-			frm.aOrg = v_User.aOrg
+			frm.File = pUser.File
+			frm.Offset = pUser.fOrg
+			frm.aOrg = pUser.aOrg
 			frm.Index = v_Index
 			frm.btnNone.Visible = True
 			frm.btnSelect.Visible = True
@@ -542,11 +542,11 @@ Module mTaiKou
 	End Function
 	Public Sub SelSamurai(ByRef v_Index As Integer, ByRef v_Text As String)
 		Dim frm As New frmSamuraiList
-		Dim v_User As cUser = aUser(iUser)
+		Dim pUser As cUser = aUser(iUser)
 		frm.Text = "选择武将"
-		frm.File = v_User.File
-		frm.Offset = v_User.fSamurai
-		frm.aSamurai = v_User.aSamurai
+		frm.File = pUser.File
+		frm.Offset = pUser.fSamurai
+		frm.aSamurai = pUser.aSamurai
 		frm.Index = v_Index
 		frm.btnNone.Visible = True
 		frm.btnSelect.Visible = True
@@ -563,20 +563,20 @@ Module mTaiKou
 		End If
 	End Function
 	Public Sub SelCastle(ByRef v_Index As Integer, ByRef v_Text As String)
-		Dim v_User As cUser = aUser(iUser)
+		Dim pUser As cUser = aUser(iUser)
 		If Predefine Then
 			Dim A_Castle As New cTxtTab
 			Dim i As Integer
-			For i = v_User.aCastleVar.Length - 1 To 0 Step -1
-				A_Castle(i) = v_User.aCastleVar(i).sName
+			For i = pUser.aCastleVar.Length - 1 To 0 Step -1
+				A_Castle(i) = pUser.aCastleVar(i).sName
 			Next
 			ShowCombo("城堡", A_Castle, v_Index, v_Text)
 		Else
 			Dim frm As New frmCastleVar
-			frm.File = v_User.File
-			frm.Offset = v_User.fCastleVar
-			frm.aCastleVar = v_User.aCastleVar
-			frm.aCastleSpy = v_User.aCastleSpy
+			frm.File = pUser.File
+			frm.Offset = pUser.fCastleVar
+			frm.aCastleVar = pUser.aCastleVar
+			frm.aCastleSpy = pUser.aCastleSpy
 			frm.Index = v_Index
 			frm.btnNone.Visible = True
 			frm.btnSelect.Visible = True
@@ -603,10 +603,10 @@ Module mTaiKou
 	End Function
 	Public Sub SelToff(ByRef v_Index As Integer, ByRef v_Text As String)
 		Dim frm As New frmToff
-		Dim v_User As cUser = aUser(iUser)
-		frm.File = v_User.File
-		frm.Offset = v_User.fToff
-		frm.aToff = v_User.aToff
+		Dim pUser As cUser = aUser(iUser)
+		frm.File = pUser.File
+		frm.Offset = pUser.fToff
+		frm.aToff = pUser.aToff
 		frm.Index = v_Index
 		frm.btnNone.Visible = True
 		frm.btnSelect.Visible = True
