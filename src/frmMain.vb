@@ -524,7 +524,7 @@ Public Class frmMain
 
         ' Each TITEM.DAT record is 16 bytes. For example, a 1600-byte file gives 100 items,
         ' numbered 0 to 99.
-        ReDim aItem(fs.Length \ 16 - 1)
+        ReDim aItem(fs.Length \ cItem.Size - 1)
 
         For iPos = 0 To aItem.Length - 1
             aItem(iPos) = New cItem(br)
@@ -558,7 +558,7 @@ Public Class frmMain
         br = New System.IO.BinaryReader(fs)
 
         ' Each TBS.DAT record is 71 bytes. For example, a 7100-byte file gives 100 samurai.
-        ReDim aSamurai(fs.Length \ 71 - 1)
+        ReDim aSamurai(fs.Length \ cSamurai.Size - 1)
 
         For iPos = 0 To aSamurai.Length - 1
             aSamurai(iPos) = New cSamurai(br)
